@@ -1,0 +1,51 @@
+Partial Class CodeRechner
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CBTM As System.Windows.Forms.CheckBox
+    Friend WithEvents CBLfdNr As System.Windows.Forms.CheckBox
+    Friend WithEvents LabelLfdNr As System.Windows.Forms.Label
+    Friend WithEvents CBH10 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBIK2n As System.Windows.Forms.CheckBox
+    Friend WithEvents CBIK3n As System.Windows.Forms.CheckBox
+    Friend WithEvents CBZKn As System.Windows.Forms.CheckBox
+    Friend WithEvents CBH8 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBLSB As System.Windows.Forms.CheckBox
+    Friend WithEvents CBDorma As System.Windows.Forms.CheckBox
+    Friend WithEvents CBMSB As System.Windows.Forms.CheckBox
+    Friend WithEvents CBW34 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBW26 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBW32 As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ClipbordText As System.Windows.Forms.Label
+    Friend WithEvents LinzenzierungMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NorroMexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeriennummerAnfordernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NorroMexToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenüDummy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents CBMSBMD As System.Windows.Forms.CheckBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxMSBMD As System.Windows.Forms.TextBox
+    Friend WithEvents CBISMD As System.Windows.Forms.CheckBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxISMD As System.Windows.Forms.TextBox
+    Friend WithEvents CBLSBMD As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxLSBMD As System.Windows.Forms.TextBox
+    Friend WithEvents LizenzdateiLöschen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotifyIcon As System.Windows.Forms.NotifyIcon
+    Friend WithEvents NotifyIconMenuStrip As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CodeRechnerMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListeEinblendenMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EinstellungenMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trenner1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HomepageMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trenner2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ÜberMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BeendenMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgrammBeenden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadseiteMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TrayIconMI As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,56 @@
+Partial Class CodeRechner
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTM As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonZeileLöschen As System.Windows.Forms.Button
+    Friend WithEvents LabelExport As System.Windows.Forms.Label
+    Friend WithEvents ButtonLöschenNr As System.Windows.Forms.Button
+    Friend WithEvents LabelNr As System.Windows.Forms.Label
+    Friend WithEvents ButtonLöschenName As System.Windows.Forms.Button
+    Friend WithEvents TextBoxName As System.Windows.Forms.TextBox
+    Friend WithEvents LabelName As System.Windows.Forms.Label
+    Friend WithEvents CodeAusgabe As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxLSB As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxMSB As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxW26 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxW32 As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxW34 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxDorma As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxH8 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents TextBoxZKn As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxIK3n As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxIK2n As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxH10 As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonLöschenEingabe As System.Windows.Forms.Button
+    Friend WithEvents ButtonRechnen As System.Windows.Forms.Button
+    Friend WithEvents TextBoxEingabe As System.Windows.Forms.TextBox
+    Friend WithEvents LabelEingabe As System.Windows.Forms.Label
+    Friend WithEvents LabeCode As System.Windows.Forms.Label
+    Friend WithEvents MenüDatei As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelLeser As System.Windows.Forms.Label
+    Friend WithEvents MenüHilfe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HilfeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenüInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents MenüOption As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Menü1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenüExtras As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenüListeEinblenden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LizenzToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Einstellungen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Standards As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CBNameX As System.Windows.Forms.CheckBox
+    Friend WithEvents CBNrX As System.Windows.Forms.CheckBox
+End Class

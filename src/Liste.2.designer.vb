@@ -1,0 +1,50 @@
+Partial Class Liste
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BearbeitenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LetzteZeileLöschenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BestimmteZeileLöschenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MehrereZeilenLöschenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents KompletteListeLöschenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Menü2 As MenuStrip
+    Friend WithEvents MenuDummy As ToolStripMenuItem
+    Friend WithEvents TabelleListe As System.Windows.Forms.DataGridView
+    Friend WithEvents DateiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ListeSchließen As ToolStripMenuItem
+    Friend WithEvents ProgrammBeendenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NachWinfemExportierenZwischenablageToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MenüOption As ToolStripMenuItem
+    Friend WithEvents Einstellungen As ToolStripMenuItem
+    Friend WithEvents MenüExportText As ToolStripMenuItem
+    Friend WithEvents NachPanelConfigExportierenMenuItem As ToolStripMenuItem
+    Friend WithEvents ExcelToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExcelKomplettSchmalToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents KomplettToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExcelAuswahlToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents ExcelKomplettVollToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExportAlsIK2ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExportAlsIK3ISToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HilfeToolStripMenuItem0 As ToolStripMenuItem
+    Friend WithEvents HilfeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents InfoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VorschauToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DruckenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SeiteEinrichtenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PageSetupDialog1 As PageSetupDialog
+    Friend WithEvents PrintDialog1 As PrintDialog
+    Friend WithEvents ToolStripComboBox1 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents DruckenZeilenMarkieren As ToolStripMenuItem
+    Friend WithEvents AusdruckZentrieren As ToolStripMenuItem
+    Friend WithEvents FarbeAuswählenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ColorDialog1 As ColorDialog
+    Friend WithEvents PrintPreviewDialog1 As PrintPreviewDialog
+    Friend WithEvents DruckerAuswählenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents InfoMenuItem As ToolStripMenuItem
+    Friend WithEvents SaveFileDialog As SaveFileDialog
+    Friend WithEvents Lfd As DataGridViewTextBoxColumn
+    Friend WithEvents Nr As DataGridViewTextBoxColumn
+    Friend WithEvents Name_ As DataGridViewTextBoxColumn
+End Class
