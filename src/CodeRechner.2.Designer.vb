@@ -48,4 +48,6 @@ Partial Class CodeRechner
     Friend WithEvents ProgrammBeenden As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DownloadseiteMI As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TrayIconMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FaEvvitixToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FaEvvitixToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
 End Class

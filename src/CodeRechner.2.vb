@@ -3,16 +3,16 @@ Imports Microsoft.Office.Interop
 Partial Public Class CodeRechner
     Inherits Form
 
-    Dim CR_Höhe As Integer = 596 'Gesamte Höhe, Konstante
-    Dim CR_BreiteKlein As Integer = 478 'Kleine Breite, Konstante
-    Dim CR_BreiteGross As Integer = 528 'Große Breite, Konstante
+    Public CR_Höhe As Integer = 596 'Gesamte Höhe, Konstante
+    Public CR_BreiteKlein As Integer = 478 'Kleine Breite, Konstante
+    Public CR_BreiteGross As Integer = 528 'Große Breite, Konstante
     ''' <summary>
     ''' Field initialisers run in declaration order, so this must stay after the two widths it uses;
     ''' 528 - 478 gives 50.
     ''' </summary>
-    Dim CR_BreiteDiff As Integer = CR_BreiteGross - CR_BreiteKlein
-    Dim CodrechnerXdiff As Decimal = 0
-    Dim ListeXdiff As Decimal = 0
+    Public CR_BreiteDiff As Integer = CR_BreiteGross - CR_BreiteKlein
+    Public CodrechnerXdiff As Decimal = 0
+    Public ListeXdiff As Decimal = 0
 
     Dim BList As New ArrayList
     ''' <summary>
@@ -45,25 +45,25 @@ Partial Public Class CodeRechner
     Public LUNI As String = "Uni, EM41xx, IK2, IK3"
     Public LMC As String = "Mifare-Classic"
     Public LMD As String = "Mifare-DesF./Ultral.,Legic Adv.,NTAG,NFC"
-    Dim hex10 As String = "HEX10"
-    Dim IK2 As String = "IK2"
-    Dim IK3IS As String = "IK3/IS"
-    Dim ZKCodierung As String = "ZK/Codierung"
-    Dim ZXUA As String = "ZX/UA"
-    Dim HEX8 As String = "HEX8, COMLock"
-    Dim HTS As String = "Hitag, HTS"
-    Dim DormaXS As String = "DormaXS"
-    Dim Wiegand34 As String = "TelenotX, ACTICON, Wiegand34"
-    Dim Wiegand32 As String = "Wiegand32"
-    Dim Wiegand26 As String = "Wiegand26"
-    Dim TimeMaster As String = "TimeMaster"
-    Dim SV_SI As String = "Scanvest ScanIdent"
-    Dim MSB As String = "MSB Mifare Classic"
-    Dim LSB As String = "LSB Mifare Classic"
-    Dim ISMC As String = "IS Mifare Classic"
-    Dim MSBMD As String = "MSB Mifare DesFire, Legic (Advanced)"
-    Dim LSBMD As String = "LSB Mifare DesFire,  Legic(Advanced)"
-    Dim ISMD As String = "IS Mifare DesFire, Legic (Advanced)"
+    Public hex10 As String = "HEX10"
+    Public IK2 As String = "IK2"
+    Public IK3IS As String = "IK3/IS"
+    Public ZKCodierung As String = "ZK/Codierung"
+    Public ZXUA As String = "ZX/UA"
+    Public HEX8 As String = "HEX8, COMLock"
+    Public HTS As String = "Hitag, HTS"
+    Public DormaXS As String = "DormaXS"
+    Public Wiegand34 As String = "TelenotX, ACTICON, Wiegand34"
+    Public Wiegand32 As String = "Wiegand32"
+    Public Wiegand26 As String = "Wiegand26"
+    Public TimeMaster As String = "TimeMaster"
+    Public SV_SI As String = "Scanvest ScanIdent"
+    Public MSB As String = "MSB Mifare Classic"
+    Public LSB As String = "LSB Mifare Classic"
+    Public ISMC As String = "IS Mifare Classic"
+    Public MSBMD As String = "MSB Mifare DesFire, Legic (Advanced)"
+    Public LSBMD As String = "LSB Mifare DesFire,  Legic(Advanced)"
+    Public ISMD As String = "IS Mifare DesFire, Legic (Advanced)"
 
     Dim f_weis As Color = SystemColors.ButtonHighlight
     Dim f_rosa As Color = Color.MistyRose
@@ -181,7 +181,7 @@ Partial Public Class CodeRechner
         Me.Enabled = False
         Me.CenterToScreen()
         Excel_Version_Ermitteln()
-        Dim Registruserdorn As String = "schneeer-cr"
+        Dim Registruserdorn As String = "valritix-cr"
         Dim Registruservalvula As String = "Valve"
         Dim Registruservalvulainst As String = "inst"
         Dim Registruservalvulaback As String = "backup"

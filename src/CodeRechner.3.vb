@@ -11,6 +11,8 @@ Partial Public Class CodeRechner
     'MIFARE-Classic
     'MIFARE-Desfire
     'Leserausgaben
+    Public Sub ButtonRechnen_Click() Handles ButtonRechnen.Click
+    End Sub
 #End Region
 
 #Region "Formular Schließen"

@@ -649,11 +649,11 @@ L46:
         End If
 
 ' Reached after the last line is read, or when the handler flags no value. The settings are saved
-' before Einstellungen_speichern runs.
+' before Eistellungen_speichern runs.
 L47:
 7000:
         My.Settings.Save()
 
-        Einstellungen_speichern()
+        Eistellungen_speichern()
     End Sub
 End Class

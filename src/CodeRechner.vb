@@ -56,6 +56,10 @@ Partial Public Class CodeRechner
 
     Public AutoFocus As Decimal
 
+    ' VB6-Konstanten für CheckState
+    Private Const vbChecked As Integer = 1
+    Private Const vbUnchecked As Integer = 0
+
 
     Private DubVergleicher As String
 
