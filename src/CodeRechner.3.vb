@@ -8,11 +8,284 @@ Partial Public Class CodeRechner
     Inherits System.Windows.Forms.Form
 
 #Region "TRANSPONDER-CODIERUNG"
-    'MIFARE-Classic
-    'MIFARE-Desfire
-    'Leserausgaben
+    ''' <summary>
+    ''' Die Kartennummer (bis 56 Bit), aus der alle Ausgabefelder berechnet werden.
+    ''' </summary>
+    Private Kartennummer As ULong
+    Private ReadOnly Zufall As New Random()
+
+    ''' <summary>
+    ''' * Umrechnen: prüft die Eingabe für den gewählten Codetyp, berechnet alle Ausgabefelder,
+    ''' setzt den PIN und trägt das Ergebnis in die geöffnete Liste ein. Fehler und Dubletten
+    ''' meldet es während eines Imports an Import_Dialog statt mit einer Meldung.
+    ''' </summary>
     Public Sub ButtonRechnen_Click() Handles ButtonRechnen.Click
+        Timer1.Enabled = False
+        TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
+        If Not Eingabe_lesen(TextBoxEingabe.Text.Trim().ToUpper(), ComboBox2Code.Text) Then
+            Ausgaben_berechnen(False)
+            Beep()
+            If Import_Dialog.Visible Then
+                Import_Dialog.ImportErrorAufgetreten = 1
+            Else
+                Meldung = "Die Eingabe """ & TextBoxEingabe.Text & """ ist kein gültiger Code vom Typ """ & ComboBox2Code.Text & """" & vbCr &
+                          "(leer, unzulässige Zeichen oder zu lang)."
+                Titel = "Eingabefehler"
+                Typ = 48
+                Msg_Box()
+            End If
+            TextBoxEingabe.Focus()
+            Exit Sub
+        End If
+        Ausgaben_berechnen(True)
+        Pin_erzeugen()
+
+        If Liste.Visible = False Then
+            ' MenüListeEinblenden_Click öffnet die Liste und trägt das berechnete Ergebnis ein.
+            If My.Settings.ListeÖffnen = 1 Then MenüListeEinblenden_Click()
+        ElseIf Dublette_erlaubt() Then
+            If IsNumeric(TextBoxNr.Text) Then My.Settings.nrcount = CInt(TextBoxNr.Text)
+            If TextBoxNr.Text = "" Then TextBoxNr.Text = My.Settings.nrcount.ToString
+            If TextBoxName.Text = "" Then TextBoxName.Text = "Benutzer " & TextBoxNr.Text.PadLeft(3, "0"c)
+            Liste_fuellen()
+            TextBoxName.Text = ""
+            TextBoxNr.Text = ""
+            TextBoxPin.Text = ""
+            TextBoxEingabe.Text = ""
+            My.Settings.nrcount = My.Settings.nrcount + 1
+            My.Settings.Save()
+            Liste.TabelleListe.FirstDisplayedScrollingRowIndex = Liste.TabelleListe.RowCount - 1
+        End If
+        TextBoxEingabe.Focus()
     End Sub
+
+    ''' <summary>
+    ''' Liest die Eingabe als Code des Typs Codetyp in die Kartennummer. Falsch ist sie, wenn sie
+    ''' leer ist, andere Zeichen enthält, zu lang ist oder den Zahlenbereich des Typs übersteigt.
+    ''' </summary>
+    Private Function Eingabe_lesen(Eingabe As String, Codetyp As String) As Boolean
+        If Codetyp = SV_SI Then Eingabe = Eingabe.Replace("-", "")
+        Dim Stellen As Integer
+        Dim Hexadezimal As Boolean = True
+        Select Case Codetyp
+            Case hex10, ZXUA, SV_SI : Stellen = 10
+            Case HEX8, HTS, MSB, LSB : Stellen = 8
+            Case MSBMD, LSBMD : Stellen = 14
+            Case IK2, IK3IS : Stellen = 13 : Hexadezimal = False
+            Case ZKCodierung : Stellen = 20 : Hexadezimal = False
+            Case DormaXS, Wiegand32, ISMC : Stellen = 10 : Hexadezimal = False
+            Case Wiegand34 : Stellen = 11 : Hexadezimal = False
+            Case ISMD : Stellen = 17 : Hexadezimal = False
+            Case Else : Return False
+        End Select
+        If Eingabe = "" Or Eingabe.Length > Stellen Then Return False
+        If Hexadezimal And Eingabe Like "*[!0-9A-F]*" Then Return False
+        If Not Hexadezimal And Eingabe Like "*[!0-9]*" Then Return False
+        Dim Wert As ULong = If(Hexadezimal, Convert.ToUInt64(Eingabe, 16), If(Codetyp = ZKCodierung, 0UL, CULng(Eingabe)))
+
+        Select Case Codetyp
+            Case ZXUA : Kartennummer = Spiegeln(Wert, 40)
+            Case SV_SI : Kartennummer = Bytes_drehen(Wert, 5)
+            Case HTS : Kartennummer = Spiegeln(Wert, 32)
+            Case LSB : Kartennummer = Bytes_drehen(Wert, 4)
+            Case LSBMD : Kartennummer = Bytes_drehen(Wert, 7)
+            Case IK2
+                ' 3 Stellen Versionsbyte, dann 10 Stellen für die unteren 32 Bit
+                Dim Lang As String = Eingabe.PadLeft(13, "0"c)
+                Dim Versionsbyte As ULong = CULng(Lang.Substring(0, 3))
+                Dim Rest As ULong = CULng(Lang.Substring(3))
+                If Versionsbyte > 255 Or Rest > &HFFFFFFFFUL Then Return False
+                Kartennummer = (Versionsbyte << 32) Or Rest
+            Case ZKCodierung
+                ' Je zwei Stellen 00 bis 15 sind eine Hex-Ziffer.
+                Dim Lang As String = Eingabe.PadLeft(20, "0"c)
+                Kartennummer = 0
+                For i As Integer = 0 To 18 Step 2
+                    Dim Ziffer As Integer = CInt(Lang.Substring(i, 2))
+                    If Ziffer > 15 Then Return False
+                    Kartennummer = (Kartennummer << 4) Or CULng(Ziffer)
+                Next
+            Case IK3IS : If Wert > &HFFFFFFFFFFUL Then Return False Else Kartennummer = Wert
+            Case DormaXS : If Wert > &HFFFFFFFFUL Then Return False Else Kartennummer = Bytes_drehen(Wert, 4)
+            Case ISMC : If Wert > &HFFFFFFFFUL Then Return False Else Kartennummer = Wert
+            Case Wiegand34 : If Wert > &H3FFFFFFFFUL Then Return False Else Kartennummer = (Wert >> 1) And &HFFFFFFFFUL
+            Case Wiegand32 : If Wert > &HFFFFFFFFUL Then Return False Else Kartennummer = (Wert >> 1) And &H3FFFFFFFUL
+            Case ISMD : If Wert > &HFFFFFFFFFFFFFFUL Then Return False Else Kartennummer = Wert
+            Case Else : Kartennummer = Wert
+        End Select
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Füllt alle Ausgabefelder aus der Kartennummer (die Formeln stehen in der README) oder leert
+    ''' sie.
+    ''' </summary>
+    Private Sub Ausgaben_berechnen(Füllen As Boolean)
+        Dim V56 As ULong = Kartennummer And &HFFFFFFFFFFFFFFUL
+        Dim V40 As ULong = Kartennummer And &HFFFFFFFFFFUL
+        Dim V32 As ULong = Kartennummer And &HFFFFFFFFUL
+        Dim V24 As ULong = Kartennummer And &HFFFFFFUL
+        Dim H10 As String = Hex(V40).PadLeft(10, "0"c)
+        Dim SV As String = Hex(Bytes_drehen(V40, 5)).PadLeft(10, "0"c)
+        If My.Settings.SV_Minus = 1 Then SV = Mid(SV, 1, 2) + "-" + Mid(SV, 3, 2) + "-" + Mid(SV, 5, 2) + "-" + Mid(SV, 7, 2) + "-" + Mid(SV, 9, 2)
+        Dim Werte As String() = {
+            H10,
+            (V40 >> 32).ToString("000") & V32.ToString("0000000000"),
+            V40.ToString("0000000000000"),
+            String.Concat(H10.Select(Function(Ziffer) Convert.ToInt32(Ziffer.ToString(), 16).ToString("00"))),
+            Hex(Spiegeln(V40, 40)).PadLeft(10, "0"c),
+            SV,
+            Hex(V32).PadLeft(8, "0"c),
+            Hex(Spiegeln(V32, 32)).PadLeft(8, "0"c),
+            Bytes_drehen(V32, 4).ToString("0000000000"),
+            Wiegand(V32, 32).ToString("00000000000"),
+            Wiegand(Kartennummer And &H3FFFFFFFUL, 30).ToString("0000000000"),
+            Wiegand(V24, 24).ToString("00000000"),
+            V24.ToString("00000000"),
+            Hex(V32).PadLeft(8, "0"c),
+            Hex(Bytes_drehen(V32, 4)).PadLeft(8, "0"c),
+            V32.ToString("0000000000"),
+            Hex(V56).PadLeft(14, "0"c),
+            Hex(Bytes_drehen(V56, 7)).PadLeft(14, "0"c),
+            V56.ToString("00000000000000000")}
+        Dim Felder As TextBox() = {TextBoxH10, TextBoxIK2n, TextBoxIK3n, TextBoxZKn, TextBoxZXUA, TextBoxSV_SI, TextBoxH8, TextBoxHTS, TextBoxDorma,
+                                   TextBoxW34, TextBoxW32, TextBoxW26, TextBoxTM, TextBoxMSB, TextBoxLSB, TextBoxISMC, TextBoxMSBMD, TextBoxLSBMD, TextBoxISMD}
+        For i As Integer = 0 To Felder.Length - 1
+            Felder(i).Text = If(Füllen, Werte(i), "")
+        Next
+        ' Kurze Varianten: die letzten 10 (IK2, IK3) bzw. 16 (ZK) Stellen
+        TextBoxIK2x.Text = Strings.Right(TextBoxIK2n.Text, 10)
+        TextBoxIK3x.Text = Strings.Right(TextBoxIK3n.Text, 10)
+        TextBoxZKx.Text = Strings.Right(TextBoxZKn.Text, 16)
+    End Sub
+
+    ' Die unteren Bits in umgekehrter Reihenfolge
+    Private Function Spiegeln(Wert As ULong, Bits As Integer) As ULong
+        Dim Ergebnis As ULong = 0
+        For i As Integer = 1 To Bits
+            Ergebnis = (Ergebnis << 1) Or (Wert And 1UL)
+            Wert >>= 1
+        Next
+        Return Ergebnis
+    End Function
+
+    ' Die unteren Bytes in umgekehrter Reihenfolge
+    Private Function Bytes_drehen(Wert As ULong, Anzahl As Integer) As ULong
+        Dim Ergebnis As ULong = 0
+        For i As Integer = 1 To Anzahl
+            Ergebnis = (Ergebnis << 8) Or (Wert And &HFFUL)
+            Wert >>= 8
+        Next
+        Return Ergebnis
+    End Function
+
+    ' Wiegand-Rahmen: gerade Parität über die obere Hälfte der Datenbits, die Datenbits, ungerade Parität über die untere Hälfte
+    Private Function Wiegand(Daten As ULong, Bits As Integer) As ULong
+        Dim Hälfte As Integer = Bits \ 2
+        Dim Gerade As ULong = CULng(Einsen(Daten >> Hälfte) Mod 2)
+        Dim Ungerade As ULong = CULng(1 - Einsen(Daten And ((1UL << Hälfte) - 1UL)) Mod 2)
+        Return (Gerade << (Bits + 1)) Or (Daten << 1) Or Ungerade
+    End Function
+
+    Private Function Einsen(Wert As ULong) As Integer
+        Return Convert.ToString(CLng(Wert), 2).Count(Function(Bit) Bit = "1"c)
+    End Function
+
+    ''' <summary>
+    ''' PIN nach BT_Pin: "aus" lässt den getippten PIN, "ein" würfelt NumericUpDownGen Ziffern (mit
+    ''' "nur gerade" eine gerade Zahl), "von" nimmt die letzten NumericUpDownGen Ziffern des in
+    ''' CB_Pin_Gen gewählten Formats.
+    ''' </summary>
+    Private Sub Pin_erzeugen()
+        Dim Stellen As Integer = CInt(NumericUpDownGen.Value)
+        If BT_Pin.Text = onTXT Then
+            Dim Pin As String = ""
+            For i As Integer = 1 To Stellen
+                Pin &= Zufall.Next(10).ToString()
+            Next
+            If CBGerade.CheckState = CheckState.Checked Then Pin = Pin.Substring(0, Stellen - 1) & (Zufall.Next(5) * 2).ToString()
+            TextBoxPin.Text = Pin
+        ElseIf BT_Pin.Text = autoTXT Then
+            TextBoxPin.Text = Strings.Right(Ausgabefeld(CB_Pin_Gen.Text).Text, Stellen)
+        End If
+    End Sub
+
+    Private Function Ausgabefeld(Format As String) As TextBox
+        Select Case Format
+            Case hex10 : Return TextBoxH10
+            Case IK2 : Return TextBoxIK2n
+            Case IK3IS : Return TextBoxIK3n
+            Case ZKCodierung : Return TextBoxZKn
+            Case ZXUA : Return TextBoxZXUA
+            Case HEX8 : Return TextBoxH8
+            Case HTS : Return TextBoxHTS
+            Case DormaXS : Return TextBoxDorma
+            Case Wiegand34 : Return TextBoxW34
+            Case Wiegand32 : Return TextBoxW32
+            Case Wiegand26 : Return TextBoxW26
+            Case TimeMaster : Return TextBoxTM
+            Case SV_SI : Return TextBoxSV_SI
+            Case MSB : Return TextBoxMSB
+            Case LSB : Return TextBoxLSB
+            Case ISMC : Return TextBoxISMC
+            Case MSBMD : Return TextBoxMSBMD
+            Case LSBMD : Return TextBoxLSBMD
+            Case Else : Return TextBoxISMD
+        End Select
+    End Function
+
+    Private Function Dublettenspalte(Format As String) As String
+        Select Case Format
+            Case hex10 : Return DubCollZelle_hex10
+            Case IK2 : Return DubCollZelle_IK2
+            Case IK3IS : Return DubCollZelle_IK3
+            Case ZKCodierung : Return DubCollZelle_ZK
+            Case ZXUA : Return DubCollZelle_ZXUA
+            Case SV_SI : Return DubCollZelle_SV_SI
+            Case HEX8 : Return DubCollZelle_HEX8
+            Case HTS : Return DubCollZelle_HTS
+            Case DormaXS : Return DubCollZelle_Dorma
+            Case Wiegand34 : Return DubCollZelle_Wiegand34
+            Case Wiegand32 : Return DubCollZelle_Wiegand32
+            Case MSB : Return DubCollZelle_MSBMC
+            Case LSB : Return DubCollZelle_LSBMC
+            Case ISMC : Return DubCollZelle_ISMC
+            Case MSBMD : Return DubCollZelle_MSBMD
+            Case LSBMD : Return DubCollZelle_LSBMD
+            Case Else : Return DubCollZelle_ISMD
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Dublettenalarm (0 aus, 1 nur Signalton, 2 Nachfrage) für Nr, Code und PIN gegen die Liste.
+    ''' Während eines Imports wird statt zu fragen eine Warnung gesetzt und die Zeile eingetragen.
+    ''' </summary>
+    Private Function Dublette_erlaubt() As Boolean
+        If My.Settings.Dublettenalarm = 0 Then Return True
+        Dim Nummer As String = If(TextBoxNr.Text = "", My.Settings.nrcount.ToString, TextBoxNr.Text)
+        Dim Codespalte As String = Dublettenspalte(ComboBox2Code.Text)
+        Dim Code As String = Ausgabefeld(ComboBox2Code.Text).Text
+        Dim Gefunden As Boolean = False
+        For Zeile As Integer = 1 To Liste.TabelleListe.RowCount - 1
+            With Liste.TabelleListe.Rows(Zeile)
+                If My.Settings.DubletteNr = 1 AndAlso CStr(.Cells(DubZelle_Nr).Value) = Nummer Then Gefunden = True
+                If My.Settings.DubletteCode = 1 AndAlso CStr(.Cells(Codespalte).Value) = Code Then Gefunden = True
+                If My.Settings.DublettePin = 1 AndAlso TextBoxPin.Text <> "" AndAlso CStr(.Cells(DubZelle_Pin).Value) = TextBoxPin.Text Then Gefunden = True
+            End With
+        Next
+        If Not Gefunden Then Return True
+        Beep()
+        If Import_Dialog.Visible Then
+            Import_Dialog.ImportWarnungAufgetreten = 1
+            Return True
+        End If
+        If My.Settings.Dublettenalarm = 1 Then Return False
+        Meldung = "Nummer, Code oder PIN stehen schon in der Liste (Dublette)." & vbCr & "Trotzdem eintragen?"
+        Titel = "Dublettenalarm"
+        Typ = vbYesNo + vbQuestion
+        Msg_Box()
+        Return Schaltfläche = vbYes
+    End Function
 #End Region
 
 #Region "Formular Schließen"
@@ -98,7 +371,7 @@ L3:
     ''' <summary>
     ''' * Nach der Leserwahl
     ''' </summary>
-    Public Sub ComboBox1Leser_SelectedIndexChanged()
+    Public Sub ComboBox1Leser_SelectedIndexChanged() Handles ComboBox1Leser.SelectedIndexChanged
         ' An out-of-range StandardEM falls back to hex10, index 0. The range check stops at 9, so
         ' SV_SI can never be the default format. StandardMC and StandardMD fall back to index 0 in
         ' the same way, with a range of 0 to 2.
@@ -181,11 +454,11 @@ L3:
         Visible = True
     End Sub
 
-    Private Sub ComboBox1Leser_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1Leser_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1Leser.DropDown
         Timer1.Enabled = False
     End Sub
 
-    Private Sub ComboBox1Leser_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1Leser_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1Leser.DropDownClosed
         ' Refills the code list for the newly chosen reader and keeps the current format if it
         ' exists there.
         ComboBox2Code_DropDown()
@@ -200,7 +473,7 @@ L3:
     ''' <summary>
     ''' * Codeauswahl
     ''' </summary>
-    Public Sub ComboBox2Code_DropDown()
+    Public Sub ComboBox2Code_DropDown() Handles ComboBox2Code.DropDown
         Timer1.Enabled = False
         ' The selection is saved before Items.Clear, which drops it, and is restored below by
         ' string value. A value that is not in the new list leaves nothing selected.
@@ -268,14 +541,14 @@ L3:
         Farben_AusgabeTexte2()
     End Sub
 
-    Private Sub ComboBox2Code_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox2Code_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2Code.SelectedIndexChanged
         Farben_AusgabeTexte2()
         TextBoxEingabe.Text = Nothing
         TextBoxEingabe.Focus()
         Timer1.Enabled = False
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
     End Sub
-    Private Sub ComboBox2Code_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox2Code_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2Code.DropDownClosed
         TextBoxEingabe.Focus()
         Timer1.Enabled = False
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight

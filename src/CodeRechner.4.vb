@@ -4,7 +4,7 @@ Partial Public Class CodeRechner
 #Region "Controls Form Code"
 
 #Region "Textbox PIN_Feld"
-    Private Sub TextBoxPin_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBoxPin_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxPin.KeyPress
         Dim PIN_Eingabe_1 As Integer = Asc(e.KeyChar)
 
         ' Only digits 0-9 (48-57), Backspace (8) and Ctrl+V (22) pass. And binds tighter than Or,
@@ -22,7 +22,7 @@ Partial Public Class CodeRechner
 
 #Region "Generieren (Min - Max)"
 
-    Private Sub ComboBoxPin_GenDropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxPin_GenDropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles CB_Pin_Gen.DropDownClosed
         TextBoxEingabe.Focus()
         ' This is the reset used after most actions: focus goes back to the input box, Timer1 is
         ' turned off and the box background is restored.
@@ -33,7 +33,7 @@ Partial Public Class CodeRechner
 
 #End Region
 #Region "Autogenerierter PIN ON / AUTO / OFF Button"
-    Public Sub Button_Pin_Click()
+    Public Sub Button_Pin_Click() Handles BT_Pin.Click
         'Button Funktion für Pin auto toggle abhängig vom aktuellen Zustand
 
         If BT_Pin.Text = offTXT Then
@@ -55,7 +55,7 @@ Partial Public Class CodeRechner
 
     End Sub
 
-    Public Sub Button_Pin_TextChanged()
+    Public Sub Button_Pin_TextChanged() Handles BT_Pin.TextChanged
         'wenn text button PIN ist on
 
         If BT_Pin.Text = onTXT Then
@@ -121,12 +121,12 @@ Partial Public Class CodeRechner
     End Sub
 
     'Änderung der Zahlen in den NumericUpDown Feldern min/Max
-    Public Sub NumericUpDownGen_ValueChanged()
+    Public Sub NumericUpDownGen_ValueChanged() Handles NumericUpDownGen.ValueChanged
         TextBoxEingabe.Focus()
         Timer1.Enabled = False
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
     End Sub
-    Private Sub NumericUpDownGen_Mouse_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumericUpDownGen_Mouse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownGen.MouseClick
         NumericUpDownGen_ValueChanged()
     End Sub
 

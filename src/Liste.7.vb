@@ -375,9 +375,9 @@ Partial Public Class Liste
         Druckbereich = CInt(((PrintDoc.DefaultPageSettings.Bounds.Width * ZollFaktor) - (PrintDoc.DefaultPageSettings.Margins.Left + PrintDoc.DefaultPageSettings.Margins.Right)) / 10)
         Druckbreite = CInt(DGVDruckbreite * ZollFaktor / 10)
         ' Warnung(Farbwechsel) ob die Listenbreite nicht in den Druckbereich passt
-        If TabelleListe.Visible = True Then
-            ' Only updated while the grid is visible; otherwise row 0 and the menu item keep their
-            ' previous state.
+        If TabelleListe.Visible = True And TabelleListe.RowCount > 0 Then
+            ' Only updated while the grid is visible and holds row 0; otherwise row 0 and the menu
+            ' item keep their previous state.
             If Druckbereich < Druckbreite Then
                 ' Red on row 0 is the flag that Druckbreite_Warnung checks, so changing this
                 ' colour here silences that message.

@@ -12,6 +12,8 @@ Public Module Oberflaeche
 
     ''' <summary>Texts of the message boxes shown so far ("Titel: Meldung").</summary>
     Public ReadOnly Meldungen As New List(Of String)
+    ''' <summary>The message boxes shown while the program started.</summary>
+    Public ReadOnly Startmeldungen As New List(Of String)
     ''' <summary>Answers for the next message boxes, in order; without one, OK or Yes is pressed.</summary>
     Public ReadOnly Antworten As New Queue(Of DialogResult)
     ''' <summary>Texts typed into the next input boxes, in order.</summary>
@@ -22,6 +24,12 @@ Public Module Oberflaeche
     Friend ReadOnly Property Forms As Code_Rechner.My.MyProject.MyForms
         Get
             Return Code_Rechner.My.MyProject.Forms
+        End Get
+    End Property
+
+    Friend ReadOnly Property Einstellungen As Code_Rechner.My.MySettings
+        Get
+            Return Code_Rechner.My.MySettings.Default
         End Get
     End Property
 
@@ -38,8 +46,10 @@ Public Module Oberflaeche
     ''' <summary>Starts the main window as the program does, once for all tests.</summary>
     Public Sub ProgrammStarten()
         Run(Sub()
-                If Not Forms.CodeRechner.Visible Then Forms.CodeRechner.Show()
+                If Forms.CodeRechner.Visible Then Return
+                Forms.CodeRechner.Show()
                 Application.DoEvents()
+                Startmeldungen.AddRange(Meldungen)
             End Sub)
     End Sub
 

@@ -2,7 +2,7 @@ Public Class StartTests
     <Fact>
     Public Sub Start_im_Testzeitraum_zeigt_Hinweis_und_Hauptfenster()
         ProgrammStarten()
-        Assert.Contains(Meldungen, Function(m) m.Contains("Standardversion!") And m.Contains("30-tägigen Demomodus"))
+        Assert.Contains(Startmeldungen, Function(m) m.Contains("Standardversion!") And m.Contains("30-tägigen Demomodus"))
         Run(Sub()
                 Dim CR = Forms.CodeRechner
                 Assert.True(CR.Visible And CR.Enabled)
