@@ -142,10 +142,10 @@ Partial Public Class CodeRechner
         CodeAusgabe.Font = New System.Drawing.Font(CodeAusgabe.Font, System.Drawing.FontStyle.Underline)
     End Sub
 
-    Private Sub Label10_16eMouseover(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label10_16eMouseover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelKurzeVariante.MouseMove
         LabelKurzeVariante.Font = New System.Drawing.Font(LabelKurzeVariante.Font, System.Drawing.FontStyle.Bold)
     End Sub
-    Private Sub Label10_16Mouseleave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label10_16Mouseleave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelKurzeVariante.MouseLeave
         LabelKurzeVariante.Font = New System.Drawing.Font(LabelKurzeVariante.Font, System.Drawing.FontStyle.Underline)
     End Sub
 
@@ -719,7 +719,7 @@ cndt:   'Abarbeitung Abbrechen
         Timer1.Enabled = False
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
     End Sub
-    Private Sub ButtonListeLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonListeLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonListeLöschen.Click
         Call Liste.AllesLöschenToolStripMenuItem_Click()
     End Sub
 
@@ -770,10 +770,10 @@ cndt:   'Abarbeitung Abbrechen
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 300:
     End Sub
-    Public Sub HompageToolStripMenuItem_Click()
+    Public Sub HompageToolStripMenuItem_Click() Handles HomepageToolStripMenuItem.Click
         Process.Start("http://www.valritix.npage.de")
     End Sub
-    Public Sub DownloadseiteToolStripMenuItem_Click()
+    Public Sub DownloadseiteToolStripMenuItem_Click() Handles DownloadseiteToolStripMenuItem.Click
         Process.Start("http://www.valritix.npage.de/cr-downloads.html")
     End Sub
 

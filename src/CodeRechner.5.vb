@@ -35,7 +35,7 @@ Partial Public Class CodeRechner
         TextBoxNr.Focus()
     End Sub
 
-    Private Sub ButtonLöschenPin_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonLöschenPin_Click(sender As Object, e As EventArgs) Handles ButtonLöschenPin.Click
         TextBoxPin.ResetText()
         TextBoxPin.Focus()
     End Sub
@@ -457,7 +457,7 @@ B899:
 
     End Sub
 
-    Sub CBPinX__Click()
+    Sub CBPinX__Click() Handles CBPinX.Click
 
         My.Settings.PinX = CBPinX.CheckState
 
@@ -527,7 +527,7 @@ B899:
 
     End Sub
 
-    Sub CBIK2x__Click()
+    Sub CBIK2x__Click() Handles CBIK2x.Click
 
         My.Settings.IK2_10 = CBIK2x.CheckState
 
@@ -593,7 +593,7 @@ B899:
 
     End Sub
 
-    Sub CBIK3x__Click()
+    Sub CBIK3x__Click() Handles CBIK3x.Click
         My.Settings.IK3_10 = CBIK3x.CheckState
 
         If My.Settings.IK3_10 = vbUnchecked Then
@@ -651,7 +651,7 @@ B899:
 
     End Sub
 
-    Sub CBZKx__Click()
+    Sub CBZKx__Click() Handles CBZKx.Click
         My.Settings.ZK_16 = CBZKx.CheckState
 
         If My.Settings.ZK_16 = vbUnchecked Then
@@ -680,7 +680,7 @@ B899:
 
     End Sub
 
-    Sub CBZXUA__Click()
+    Sub CBZXUA__Click() Handles CBZXUA.Click
 
         My.Settings.ZXUA = CBZXUA.CheckState
 
@@ -722,7 +722,7 @@ B899:
 
     End Sub
 
-    Sub CBHTS__Click()
+    Sub CBHTS__Click() Handles CBHTS.Click
 
         My.Settings.HTS = CBHTS.CheckState
 

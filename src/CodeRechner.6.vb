@@ -133,7 +133,7 @@ Partial Public Class CodeRechner
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
-    Public Sub CBSV_SI__Click()
+    Public Sub CBSV_SI__Click() Handles CBSV_SI.Click
 
         My.Settings.SV_SI = CBSV_SI.CheckState
         If My.Settings.SV_SI = 0 Then
@@ -153,7 +153,7 @@ Partial Public Class CodeRechner
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
-    Public Sub CBSV_Minus__Click()
+    Public Sub CBSV_Minus__Click() Handles CBSV_Minus.Click
 
         My.Settings.SV_Minus = CBSV_Minus.CheckState
         TextBoxEingabe.Focus()
@@ -227,7 +227,7 @@ Partial Public Class CodeRechner
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
-    Public Sub CBISMC__Click()
+    Public Sub CBISMC__Click() Handles CBISMC.Click
 
         My.Settings.ISMC = CBISMC.CheckState
         If My.Settings.ISMC = 0 Then
@@ -342,7 +342,7 @@ Partial Public Class CodeRechner
 2000:
     End Sub
 
-    Private Sub TextBoxIK2x_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub TextBoxIK2x_DoubleClick(sender As Object, e As EventArgs) Handles TextBoxIK2x.DoubleClick
         On Error GoTo 2000
         My.Computer.Clipboard.Clear()
         My.Computer.Clipboard.SetText(Me.TextBoxIK2x.Text)
@@ -364,7 +364,7 @@ Partial Public Class CodeRechner
 2000:
     End Sub
 
-    Private Sub TextBoxIK3x_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub TextBoxIK3x_DoubleClick(sender As Object, e As EventArgs) Handles TextBoxIK3x.DoubleClick
         On Error GoTo 2000
         My.Computer.Clipboard.Clear()
         My.Computer.Clipboard.SetText(Me.TextBoxIK3x.Text)
@@ -386,7 +386,7 @@ Partial Public Class CodeRechner
 2000:
     End Sub
 
-    Private Sub TextBoxZKx_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub TextBoxZKx_DoubleClick(sender As Object, e As EventArgs) Handles TextBoxZKx.DoubleClick
         On Error GoTo 2000
         My.Computer.Clipboard.Clear()
         My.Computer.Clipboard.SetText(Me.TextBoxZKx.Text)
@@ -397,7 +397,7 @@ Partial Public Class CodeRechner
 2000:
     End Sub
 
-    Private Sub TextBoxZXUA_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub TextBoxZXUA_DoubleClick(sender As Object, e As EventArgs) Handles TextBoxZXUA.DoubleClick
         On Error GoTo 2000
         My.Computer.Clipboard.Clear()
         My.Computer.Clipboard.SetText(Me.TextBoxZXUA.Text)
@@ -419,7 +419,7 @@ Partial Public Class CodeRechner
 2000:
     End Sub
 
-    Private Sub TextBoxHTS_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub TextBoxHTS_DoubleClick(sender As Object, e As EventArgs) Handles TextBoxHTS.DoubleClick
 
         On Error GoTo 2000
         My.Computer.Clipboard.Clear()
@@ -491,7 +491,7 @@ Partial Public Class CodeRechner
 2000:
     End Sub
 
-    Private Sub TextBoxSV_SI_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub TextBoxSV_SI_DoubleClick(sender As Object, e As EventArgs) Handles TextBoxSV_SI.DoubleClick
 
         On Error GoTo 2000
         My.Computer.Clipboard.Clear()
@@ -527,7 +527,7 @@ Partial Public Class CodeRechner
 2000:
     End Sub
 
-    Private Sub TextBoxISMC_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub TextBoxISMC_DoubleClick(sender As Object, e As EventArgs) Handles TextBoxISMC.DoubleClick
 
         On Error GoTo 2000
         My.Computer.Clipboard.Clear()
@@ -676,7 +676,7 @@ Partial Public Class CodeRechner
         Timer2.Enabled = False
     End Sub
 
-    Private Sub Timer2Tick(sender As Object, e As EventArgs)
+    Private Sub Timer2Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         ' nitimer is reset only when the menu is hidden here, not when Timer2 is stopped. Ticks
         ' from earlier interrupted countdowns therefore still count toward nitim.
         nitimer += 1
@@ -707,7 +707,7 @@ Partial Public Class CodeRechner
     Private Sub NotifyIconMenuListeEinblendenMI(sender As Object, e As EventArgs) Handles ListeEinblendenMI.Click
         Call MenüListeEinblenden_Click()
     End Sub
-    Private Sub ExternImportMI_Click(sender As Object, e As EventArgs)
+    Private Sub ExternImportMI_Click(sender As Object, e As EventArgs) Handles ExternImportMI.Click, ExternImportierenToolStripMenuItem.Click
         Call ExternImport()
 
     End Sub

@@ -489,7 +489,7 @@ Partial Public Class CodeRechner
 
 2000:
     End Sub
-    Private Sub NachUpdateSuchenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub NachUpdateSuchenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NachUpdateSuchenToolStripMenuItem.Click, UpdateMI.Click
         Blacklist()
         ManuelleUpdateSuche()
     End Sub

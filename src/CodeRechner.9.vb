@@ -190,7 +190,7 @@ Partial Public Class CodeRechner
                             "Dunkelrosa: Höchstwahrscheinlich nicht korrekt.")
     End Sub
     '_________________________________________________________________________
-    Private Sub LabelKurzeVariante_click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LabelKurzeVariante_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelKurzeVariante.Click
         ToolTip1.SetToolTip(Me.LabelKurzeVariante, "Auswahl für die gekürzte Ausgabe in der Textbox und in der Liste." & vbCr & _
                             "In der Liste sind immer beide Varianten enthalten:" & vbCr & _
                             vbCr & _

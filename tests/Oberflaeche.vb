@@ -43,6 +43,11 @@ Public Module Oberflaeche
         Return CType(Vermittler.Invoke(Abfrage), T)
     End Function
 
+    ''' <summary>Raises a control's Click (or DoubleClick) as a mouse click does.</summary>
+    Public Sub Klicken(Element As Control, Optional Doppelt As Boolean = False)
+        Element.GetType().GetMethod(If(Doppelt, "OnDoubleClick", "OnClick"), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(Element, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Starts the main window as the program does, once for all tests.</summary>
     Public Sub ProgrammStarten()
         Run(Sub()
