@@ -50,7 +50,9 @@ Partial Public Class Liste
         ' True prints in landscape, False in portrait.
         PrintDoc.DefaultPageSettings.Landscape = My.Settings.Blattformat
 
-        SpaltenBreitenErmitteln()
+        ' Mono raises Shown inside Show(), before the caller has built row 0 and set the columns,
+        ' so the widths are measured once that caller has finished.
+        BeginInvoke(New MethodInvoker(AddressOf SpaltenBreitenErmitteln))
 
         'Form zentrieren, wenn Import_Dialog nicht sichtbar und Hauptfenster minimiert
         If (Not Import_Dialog.Visible) Then

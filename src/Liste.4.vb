@@ -35,6 +35,7 @@ Partial Public Class Liste
             SaveDialogPfadUndDateiname() 'SaveDialog Pfad und Dateinamen auswerten
 
             ExcelArbeitsblattErstellen() 'Neue Arbeitsmappe erstellen
+            WorkBook = xlApp.Workbooks.Add
 
             'Anzahl gebrauchter Variablen
             Code_Rechner.ErstellungExcel.Label1.Text = "Definiere Variablen..."

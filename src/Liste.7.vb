@@ -434,7 +434,8 @@ Partial Public Class Liste
         On Error GoTo 6000
 
         Dim CellRect As Rectangle = New Rectangle
-        Dim CellFormat As New StringFormat
+        ' NoClip: under Mono the printer graphics clip text in device pixels and drop every cell text.
+        Dim CellFormat As New StringFormat(StringFormatFlags.NoClip)
         Dim SeitenWidth As Decimal
         Dim SeitenHeight As Decimal
         Dim LeftMargin As Decimal

@@ -96,10 +96,10 @@ Public Module Oberflaeche
                 Dim Knoepfe As MessageBoxButtons = CType(Feld(Fenster, "msgbox_buttons"), MessageBoxButtons)
                 Dim Standard As DialogResult = If(Knoepfe = MessageBoxButtons.YesNo Or Knoepfe = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
                 Fenster.DialogResult = If(Antworten.Count > 0, Antworten.Dequeue(), Standard)
-            ElseIf Typname.Contains("VBInputBox") OrElse Typname.Contains("InputBox") Then
-                Dim Text As TextBox = Fenster.Controls.OfType(Of TextBox)().First()
-                Text.Text = If(Eingaben.Count > 0, Eingaben.Dequeue(), "")
-                Fenster.AcceptButton.PerformClick()
+            ElseIf Fenster.GetType() Is GetType(Form) AndAlso Fenster.Controls.OfType(Of TextBox)().Any() Then
+                ' The input box of the Visual Basic runtime is a plain form with a text box.
+                Fenster.Controls.OfType(Of TextBox)().First().Text = If(Eingaben.Count > 0, Eingaben.Dequeue(), "")
+                Fenster.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
             ElseIf Dateinamen.Count > 0 AndAlso Feld(Fenster, "owner") IsNot Nothing AndAlso TypeOf Feld(Fenster, "owner") Is FileDialog Then
                 Dim Dialog As FileDialog = CType(Feld(Fenster, "owner"), FileDialog)
                 CType(Feld(Dialog, "fileNameComboBox"), ComboBox).Text = Dateinamen.Dequeue()
