@@ -174,6 +174,10 @@ Partial Public Class CodeRechner
     Public autoTXT As String = "von" 'Textausgabe autoloadValue = von
 
     Private Sub CodeRechner_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when ShowInTaskbar recreates the window; the start runs once.
+        Static Geladen As Boolean
+        If Geladen Then Exit Sub
+        Geladen = True
 
         ' The wait window stays open and this form stays disabled until MyBase_Shown re-enables it
         ' and closes the window, so no input arrives during the licence checks.

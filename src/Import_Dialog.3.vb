@@ -72,6 +72,7 @@ Partial Public Class Import_Dialog
         ' The reader list is filled first, because SelectedItem can only select a value that is
         ' already in Items. The handler is then called directly so the dependent fields follow the
         ' selection.
+        CodeRechner.ComboBox1Leser.Items.Clear()
         CodeRechner.ComboBox1Leser_ItemAdd()
         CodeRechner.ComboBox1Leser.SelectedItem = Standard_Format
         CodeRechner.ComboBox1Leser_SelectedIndexChanged()
@@ -339,8 +340,8 @@ Partial Public Class Import_Dialog
             DateiTypCB.Items.Add(StartText)
 
             ' The Excel entry is added only when xlIsInst is set, so it shifts every later entry
-            ' by one. The fixed SelectedIndex checks in DateiTypComboBox_TextChanged depend on
-            ' this order. StartText holds index 0 until DateiTypComboBox_DropDown removes it.
+            ' by one; the handlers therefore compare the selected item, not its index. StartText
+            ' holds index 0 until DateiTypComboBox_DropDown removes it.
             If CodeRechner.xlIsInst Then
                 DateiTypCB.Items.Add(excel)
             End If
@@ -365,7 +366,8 @@ Partial Public Class Import_Dialog
 #End Region
 
 #Region "Wenn der Anwender eine Auswahl trifft"
-    Private Sub DateiTypComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateiTypCB.TextChanged
+    ' Mono raises no TextChanged when the selection of a DropDownList changes, so SelectedIndexChanged runs it too.
+    Private Sub DateiTypComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateiTypCB.TextChanged, DateiTypCB.SelectedIndexChanged
 
         ' Every change of file type resets the column checkboxes and their settings, and also
         ' empties the clipboard.
@@ -375,14 +377,14 @@ Partial Public Class Import_Dialog
         ' The message box is rewritten only while ImportDurchlaufen is 0. Any other value keeps
         ' the current log text.
         If ImportDurchlaufen = 0 Then
-            If DateiTypCB.Text = StartText Or DateiTypCB.SelectedIndex = 2 Then
+            If DateiTypCB.Text = StartText Or DateiTypCB.SelectedItem Is txt Then
                 MitteilungenTextBox.Text = DialogText0_1 + Chr(13) + Chr(10) + Chr(13) + Chr(10) + DialogText5_1
             Else
                 MitteilungenTextBox.Text = DialogText0_1
             End If
 
-            ' For index 0 this replaces the text set just above.
-            If DateiTypCB.SelectedIndex = 0 Then
+            ' For Excel this replaces the text set just above.
+            If DateiTypCB.SelectedItem Is excel Then
                 MitteilungenTextBox.Text = DialogText0_1 + Chr(13) + Chr(10) + Chr(13) + Chr(10) + DialogText0_2
             End If
         End If
@@ -428,7 +430,7 @@ Partial Public Class Import_Dialog
             CodeCB_DropDownItemAdd_All()
         End If
 
-        If DateiTypCB.SelectedIndex = 0 Or DateiTypCB.SelectedIndex = 1 Or DateiTypCB.SelectedIndex = 2 Then
+        If DateiTypCB.SelectedItem Is excel Or DateiTypCB.SelectedItem Is csv Or DateiTypCB.SelectedItem Is txt Then
             DateiTB.Enabled = True
             DateiTB.BackColor = SystemColors.Window
             ÖffnenButton.Enabled = True
@@ -438,9 +440,9 @@ Partial Public Class Import_Dialog
             CodeCB_DropDownItemAdd_All()
         End If
 
-        ' The placeholder and index 4 both disable file selection. Only index 4 goes on to enable
-        ' the code list and the column checkboxes.
-        If DateiTypCB.Text = StartText Or DateiTypCB.SelectedIndex = 4 Then 'Winfem ZwA
+        ' The placeholder and the Winfem clipboard both disable file selection. Only the clipboard
+        ' goes on to enable the code list and the column checkboxes.
+        If DateiTypCB.Text = StartText Or DateiTypCB.SelectedItem Is winfemZwA Then 'Winfem ZwA
             DateiTB.Enabled = False
             DateiTB.BackColor = SystemColors.Control
             ÖffnenButton.Enabled = False
@@ -483,9 +485,9 @@ Partial Public Class Import_Dialog
 
         End If
 
-        ' Only index 3 keeps the reader and code boxes of the main window filled. Every other
-        ' index clears them.
-        If DateiTypCB.SelectedIndex = 3 Then 'Winfem ZwA Codetyp
+        ' Only the Winfem file keeps the reader and code boxes of the main window filled. Every
+        ' other type clears them.
+        If DateiTypCB.SelectedItem Is winfem Then 'Winfem ZwA Codetyp
             CodeCB.Items.Clear()
             CodeCB.DropDownStyle = ComboBoxStyle.DropDownList
             CodeCB.Enabled = False

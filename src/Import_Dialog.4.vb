@@ -413,8 +413,8 @@ Partial Public Class Import_Dialog
 
     Private Sub TrennCB_DropDownClosed() Handles TrennzeichenCB.DropDownClosed
 
-        ' Only indices 0 to 3 map to a preset separator text (TZ1Text to TZ4Text). Start is
-        ' enabled only once a code format other than the StartText placeholder is chosen.
+        ' Indices 0 to 5 map to a preset separator text (TZ1Text to TZ6Text). Start is enabled
+        ' only once a code format other than the StartText placeholder is chosen.
         If TrennzeichenCB.SelectedIndex = 0 Then
             TrennzeichenCB.Text = TZ1Text
             If Not CodeCB.Text = StartText Then
@@ -438,6 +438,20 @@ Partial Public Class Import_Dialog
 
         If TrennzeichenCB.SelectedIndex = 3 Then
             TrennzeichenCB.Text = TZ4Text
+            If Not CodeCB.Text = StartText Then
+                ImportStartButton.Enabled = True
+            End If
+        End If
+
+        If TrennzeichenCB.SelectedIndex = 4 Then
+            TrennzeichenCB.Text = TZ5Text
+            If Not CodeCB.Text = StartText Then
+                ImportStartButton.Enabled = True
+            End If
+        End If
+
+        If TrennzeichenCB.SelectedIndex = 5 Then
+            TrennzeichenCB.Text = TZ6Text
             If Not CodeCB.Text = StartText Then
                 ImportStartButton.Enabled = True
             End If
@@ -489,7 +503,9 @@ Partial Public Class Import_Dialog
             If TrennzeichenCB.SelectedIndex = 0 _
                 Or TrennzeichenCB.SelectedIndex = 1 _
                 Or TrennzeichenCB.SelectedIndex = 2 _
-                Or TrennzeichenCB.SelectedIndex = 3 Then
+                Or TrennzeichenCB.SelectedIndex = 3 _
+                Or TrennzeichenCB.SelectedIndex = 4 _
+                Or TrennzeichenCB.SelectedIndex = 5 Then
 
                 ImportStartButton.Enabled = True
 
@@ -497,7 +513,7 @@ Partial Public Class Import_Dialog
 
             ' A typed separator must be exactly one character. Example: ";" enables Start, while
             ' "" or ";;" disables it.
-            If TrennzeichenCB.SelectedIndex < 0 Or TrennzeichenCB.SelectedIndex > 3 Then
+            If TrennzeichenCB.SelectedIndex < 0 Or TrennzeichenCB.SelectedIndex > 5 Then
 
                 If TrennzeichenCB.Text.Length = 1 Then
                     ImportStartButton.Enabled = True

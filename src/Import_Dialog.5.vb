@@ -267,9 +267,9 @@ Partial Public Class Import_Dialog
         If NummerCheckBox.CheckState = CheckState.Unchecked Then
             NummerTB.Enabled = False
         Else
-            ' File-type indexes 3 and 4 are text files; the checkbox can be checked but the column
-            ' box stays disabled.
-            If DateiTypCB.SelectedIndex = 3 Or DateiTypCB.SelectedIndex = 4 Then 'txt Datei
+            ' The Winfem file and clipboard have fixed columns; the checkbox can be checked but the
+            ' column box stays disabled.
+            If DateiTypCB.SelectedItem Is winfem Or DateiTypCB.SelectedItem Is winfemZwA Then 'txt Datei
                 NummerTB.Enabled = False
             Else
                 NummerTB.Enabled = True
@@ -289,7 +289,7 @@ Partial Public Class Import_Dialog
             My.Settings.Name = 0
             NameTB.Enabled = False
         Else
-            If DateiTypCB.SelectedIndex = 3 Or DateiTypCB.SelectedIndex = 4 Then 'txt Datei
+            If DateiTypCB.SelectedItem Is winfem Or DateiTypCB.SelectedItem Is winfemZwA Then 'txt Datei
                 NameTB.Enabled = False
             Else
                 My.Settings.Name = 1
@@ -309,7 +309,7 @@ Partial Public Class Import_Dialog
             My.Settings.PinX = 0
             PinTB.Enabled = False
         Else
-            If DateiTypCB.SelectedIndex = 3 Or DateiTypCB.SelectedIndex = 4 Then 'txt Datei
+            If DateiTypCB.SelectedItem Is winfem Or DateiTypCB.SelectedItem Is winfemZwA Then 'txt Datei
                 PinTB.Enabled = False
             Else
                 My.Settings.PinX = 1

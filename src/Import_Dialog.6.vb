@@ -373,6 +373,12 @@ ImportWeiter:
         If TrennzeichenCB.SelectedItem Is TZ4Text Then
             SplitWort = TZ4
         End If
+        If TrennzeichenCB.SelectedItem Is TZ5Text Then
+            SplitWort = TZ5
+        End If
+        If TrennzeichenCB.SelectedItem Is TZ6Text Then
+            SplitWort = TZ6
+        End If
 
         ' Split uses only the first character of its argument, so a delimiter must be exactly one
         ' character. TZ7 is rejected. Either case ends the import without a message.

@@ -62,6 +62,9 @@ Partial Public Class Import_Dialog
         ImportErrorZaehler = 0
 
         ImportWarnungZähler = 0
+        IS_IK3_Zaehler = 0
+        IS_MC_Zaehler = 0
+        IS_MD_Zaehler = 0
         Dim intText() As String
         Dim x As Integer = Line
 

@@ -45,7 +45,12 @@ Public Module Oberflaeche
 
     ''' <summary>Raises a control's Click (or DoubleClick) as a mouse click does.</summary>
     Public Sub Klicken(Element As Control, Optional Doppelt As Boolean = False)
-        Element.GetType().GetMethod(If(Doppelt, "OnDoubleClick", "OnClick"), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(Element, {EventArgs.Empty})
+        Auslösen(Element, If(Doppelt, "OnDoubleClick", "OnClick"))
+    End Sub
+
+    ''' <summary>Raises an event of a control through its On... method, e.g. "OnDropDownClosed".</summary>
+    Public Sub Auslösen(Element As Control, Methode As String)
+        Element.GetType().GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(Element, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Starts the main window as the program does, once for all tests.</summary>
