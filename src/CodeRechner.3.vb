@@ -372,11 +372,10 @@ L3:
     ''' * Nach der Leserwahl
     ''' </summary>
     Public Sub ComboBox1Leser_SelectedIndexChanged() Handles ComboBox1Leser.SelectedIndexChanged
-        ' An out-of-range StandardEM falls back to hex10, index 0. The range check stops at 9, so
-        ' SV_SI can never be the default format. StandardMC and StandardMD fall back to index 0 in
-        ' the same way, with a range of 0 to 2.
+        ' An out-of-range StandardEM falls back to hex10, index 0; the range is 0 to 10. StandardMC
+        ' and StandardMD fall back to index 0 in the same way, with a range of 0 to 2.
         If My.Settings.StandardEM < 0 Then StandardEM = hex10
-        If My.Settings.StandardEM > 9 Then StandardEM = hex10
+        If My.Settings.StandardEM > 10 Then StandardEM = hex10
         If My.Settings.StandardEM = 0 Then StandardEM = hex10
         If My.Settings.StandardEM = 1 Then StandardEM = IK2
         If My.Settings.StandardEM = 2 Then StandardEM = IK3IS
@@ -387,6 +386,7 @@ L3:
         If My.Settings.StandardEM = 7 Then StandardEM = DormaXS
         If My.Settings.StandardEM = 8 Then StandardEM = Wiegand34
         If My.Settings.StandardEM = 9 Then StandardEM = Wiegand32
+        If My.Settings.StandardEM = 10 Then StandardEM = SV_SI
         If My.Settings.StandardMC < 0 Then StandardMC = MSB
         If My.Settings.StandardMC > 2 Then StandardMC = MSB
         If My.Settings.StandardMC = 0 Then StandardMC = MSB

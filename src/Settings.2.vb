@@ -439,6 +439,12 @@ Partial Public Class Settings
                 CodeRechner.ComboBox2Code.Items.Add(CodeRechner.DormaXS) : CodeRechner.ComboBox2Code.SelectedIndex = 0
             End If
 
+            If My.Settings.StandardEM = 8 And CodeRechner.ComboBox1Leser.SelectedItem Is CodeRechner.LUNI Then
+                CodeRechner.ComboBox2Code.Items.Clear()
+                CodeRechner.ComboBox2Code.Text = Nothing
+                CodeRechner.ComboBox2Code.Items.Add(CodeRechner.Wiegand34) : CodeRechner.ComboBox2Code.SelectedIndex = 0
+            End If
+
             If My.Settings.StandardEM = 9 And CodeRechner.ComboBox1Leser.SelectedItem Is CodeRechner.LUNI Then
                 CodeRechner.ComboBox2Code.Items.Clear()
                 CodeRechner.ComboBox2Code.Text = Nothing

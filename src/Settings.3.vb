@@ -97,22 +97,22 @@ Partial Public Class Settings
         If CBNotifyIcon.CheckState = CheckState.Checked Then CodeRechner.NotifyIcon.Visible = True
         If CBNotifyIcon.CheckState = CheckState.Unchecked Then CodeRechner.NotifyIcon.Visible = False
     End Sub
-    Private Sub CBIK2x_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CBIK2x_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBIK2x.CheckedChanged
         If CBIK2x.CheckState = CheckState.Checked Then CBIK2n.CheckState = CheckState.Checked
     End Sub
-    Private Sub CBIK2n_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CBIK2n_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBIK2n.CheckedChanged
         If CBIK2n.CheckState = CheckState.Unchecked Then CBIK2x.CheckState = CheckState.Unchecked
     End Sub
-    Private Sub CBIK3x_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CBIK3x_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBIK3x.CheckedChanged
         If CBIK3x.CheckState = CheckState.Checked Then CBIK3n.CheckState = CheckState.Checked
     End Sub
-    Private Sub CBIK3n_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CBIK3n_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBIK3n.CheckedChanged
         If CBIK3n.CheckState = CheckState.Unchecked Then CBIK3x.CheckState = CheckState.Unchecked
     End Sub
-    Private Sub CBZKx_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CBZKx_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBZKx.CheckedChanged
         If CBZKx.CheckState = CheckState.Checked Then CBZKn.CheckState = CheckState.Checked
     End Sub
-    Private Sub CBZKn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CBZKn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBZKn.CheckedChanged
         If CBZKn.CheckState = CheckState.Unchecked Then CBZKx.CheckState = CheckState.Unchecked
     End Sub
 
