@@ -112,6 +112,8 @@ Partial Public Class Import_Dialog
             Liste.Enabled = True
             CodeRechner.Location = New Point(-CodeRechner.CodrechnerXdiff, 0)
         Else
+            ' Mono ignores Close on a disabled form; ExternImport disabled the list.
+            Liste.Enabled = True
             Liste.Close()
             ' The window is centered in the working area, e.g. a 1920x1040 area and a 600x400
             ' window give (660, 320). The divisions yield Double values, which are rounded to
