@@ -106,7 +106,9 @@ Public Class ListeTests
 
     <Fact>
     Public Sub Drucken_erzeugt_ein_PDF_auf_dem_Standarddrucker()
-        Dim PDFOrdner As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        ' CUPS-PDF writes to ~/PDF of the printing user, as the passwd file names that home.
+        Dim Heim As String = File.ReadAllLines("/etc/passwd").Select(Function(z) z.Split(":"c)).First(Function(f) f(0) = Environment.UserName)(5)
+        Dim PDFOrdner As String = Path.Combine(Heim, "PDF")
         Dim Vorher As Integer = If(Directory.Exists(PDFOrdner), Directory.GetFiles(PDFOrdner, "*.pdf").Length, 0)
         Run(Sub() Forms.Liste.DruckenToolStripMenuItem.PerformClick())
         Dim Ende As Date = Now.AddSeconds(30)
