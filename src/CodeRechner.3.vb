@@ -117,8 +117,8 @@ Partial Public Class CodeRechner
     End Function
 
     ''' <summary>
-    ''' Füllt alle Ausgabefelder aus der Kartennummer (die Formeln stehen in der README) oder leert
-    ''' sie.
+    ''' Füllt alle Ausgabefelder aus der Kartennummer V oder leert sie. Die Formel jedes Feldes
+    ''' steht neben seinem Wert und als Tabelle in der README.
     ''' </summary>
     Private Sub Ausgaben_berechnen(Füllen As Boolean)
         Dim V56 As ULong = Kartennummer And &HFFFFFFFFFFFFFFUL
@@ -129,25 +129,25 @@ Partial Public Class CodeRechner
         Dim SV As String = Hex(Bytes_drehen(V40, 5)).PadLeft(10, "0"c)
         If My.Settings.SV_Minus = 1 Then SV = Mid(SV, 1, 2) + "-" + Mid(SV, 3, 2) + "-" + Mid(SV, 5, 2) + "-" + Mid(SV, 7, 2) + "-" + Mid(SV, 9, 2)
         Dim Werte As String() = {
-            H10,
-            (V40 >> 32).ToString("000") & V32.ToString("0000000000"),
-            V40.ToString("0000000000000"),
-            String.Concat(H10.Select(Function(Ziffer) Convert.ToInt32(Ziffer.ToString(), 16).ToString("00"))),
-            Hex(Spiegeln(V40, 40)).PadLeft(10, "0"c),
-            SV,
-            Hex(V32).PadLeft(8, "0"c),
-            Hex(Spiegeln(V32, 32)).PadLeft(8, "0"c),
-            Bytes_drehen(V32, 4).ToString("0000000000"),
-            Wiegand(V32, 32).ToString("00000000000"),
-            Wiegand(Kartennummer And &H3FFFFFFFUL, 30).ToString("0000000000"),
-            Wiegand(V24, 24).ToString("00000000"),
-            V24.ToString("00000000"),
-            Hex(V32).PadLeft(8, "0"c),
-            Hex(Bytes_drehen(V32, 4)).PadLeft(8, "0"c),
-            V32.ToString("0000000000"),
-            Hex(V56).PadLeft(14, "0"c),
-            Hex(Bytes_drehen(V56, 7)).PadLeft(14, "0"c),
-            V56.ToString("00000000000000000")}
+            H10, ' HEX10: V mod 2^40 als 10 Hex-Ziffern
+            (V40 >> 32).ToString("000") & V32.ToString("0000000000"), ' IK2: Bits 32-39 als 3 Dezimalstellen, dann V mod 2^32 als 10 Dezimalstellen
+            V40.ToString("0000000000000"), ' IK3/IS: V mod 2^40 als 13 Dezimalstellen
+            String.Concat(H10.Select(Function(Ziffer) Convert.ToInt32(Ziffer.ToString(), 16).ToString("00"))), ' ZK: jede Hex-Ziffer von HEX10 als 00 bis 15
+            Hex(Spiegeln(V40, 40)).PadLeft(10, "0"c), ' ZX/UA: die 40 Bit von HEX10 rückwärts
+            SV, ' ScanIdent: die 5 Bytes von HEX10 rückwärts
+            Hex(V32).PadLeft(8, "0"c), ' HEX8: V mod 2^32 als 8 Hex-Ziffern
+            Hex(Spiegeln(V32, 32)).PadLeft(8, "0"c), ' HTS: die 32 Bit von HEX8 rückwärts
+            Bytes_drehen(V32, 4).ToString("0000000000"), ' DormaXS: die 4 Bytes von HEX8 rückwärts, dezimal
+            Wiegand(V32, 32).ToString("00000000000"), ' Wiegand34: Rahmen um 32 Datenbits, dezimal
+            Wiegand(Kartennummer And &H3FFFFFFFUL, 30).ToString("0000000000"), ' Wiegand32: Rahmen um 30 Datenbits, dezimal
+            Wiegand(V24, 24).ToString("00000000"), ' Wiegand26: Rahmen um 24 Datenbits, dezimal
+            V24.ToString("00000000"), ' TimeMaster: V mod 2^24 als 8 Dezimalstellen
+            Hex(V32).PadLeft(8, "0"c), ' MSB Mifare Classic: UID V mod 2^32, höchstes Byte zuerst
+            Hex(Bytes_drehen(V32, 4)).PadLeft(8, "0"c), ' LSB Mifare Classic: dieselben 4 Bytes rückwärts
+            V32.ToString("0000000000"), ' IS Mifare Classic: V mod 2^32 als 10 Dezimalstellen
+            Hex(V56).PadLeft(14, "0"c), ' MSB DesFire: UID V mod 2^56, höchstes Byte zuerst
+            Hex(Bytes_drehen(V56, 7)).PadLeft(14, "0"c), ' LSB DesFire: dieselben 7 Bytes rückwärts
+            V56.ToString("00000000000000000")} ' IS DesFire: V mod 2^56 als 17 Dezimalstellen
         Dim Felder As TextBox() = {TextBoxH10, TextBoxIK2n, TextBoxIK3n, TextBoxZKn, TextBoxZXUA, TextBoxSV_SI, TextBoxH8, TextBoxHTS, TextBoxDorma,
                                    TextBoxW34, TextBoxW32, TextBoxW26, TextBoxTM, TextBoxMSB, TextBoxLSB, TextBoxISMC, TextBoxMSBMD, TextBoxLSBMD, TextBoxISMD}
         For i As Integer = 0 To Felder.Length - 1
