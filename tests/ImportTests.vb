@@ -115,6 +115,12 @@ Public Class ImportTests
                 Assert.Equal(FormWindowState.Normal, Forms.CodeRechner.WindowState)
                 Assert.Equal(3, Forms.CodeRechner.ComboBox1Leser.Items.Count)
             End Sub)
+        ' Afterwards the main window converts a code typed into the input field's place.
+        Tippen(Forms.CodeRechner.TextBoxEingabe, "0123ABCDEF")
+        Run(Sub()
+                Forms.CodeRechner.ButtonRechnen.PerformClick()
+                Assert.Equal("0010598461935", Forms.CodeRechner.TextBoxIK2n.Text)
+            End Sub)
     End Sub
 
     <Fact>

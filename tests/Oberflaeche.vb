@@ -53,6 +53,13 @@ Public Module Oberflaeche
         Element.GetType().GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(Element, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Clicks into a control's place on the screen and types the text there with real keys (xdotool).</summary>
+    Public Sub Tippen(Element As Control, Text As String)
+        Dim Stelle As Point = Run(Function() Element.PointToScreen(New Point(5, Element.Height \ 2)))
+        Process.Start("xdotool", $"mousemove {Stelle.X} {Stelle.Y} click 1 sleep 0.3 type --delay 20 {Text}").WaitForExit()
+        Thread.Sleep(500)
+    End Sub
+
     ''' <summary>Starts the main window as the program does, once for all tests.</summary>
     Public Sub ProgrammStarten()
         Run(Sub()
