@@ -44,7 +44,7 @@ Public Class EinstellungenTests
     End Sub
 
     <Fact>
-    Public Sub Lizenzeingabe_speichert_die_Zeile_und_die_Prüfung_lehnt_sie_hier_ab()
+    Public Sub Lizenzeingabe_speichert_die_Zeile_die_Prüfung_lehnt_sie_hier_ab_und_Löschen_entfernt_sie()
         Dim Datei As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Code-Rechner.liz")
         Dim Zeile As String = "AB128CDEF0123456789ABCDEF0123456789012345"
         Try
@@ -63,6 +63,9 @@ Public Class EinstellungenTests
             Run(Sub() Forms.CodeRechner.Lizenz_ermitteln())
             Assert.Equal(0D, Einstellungen.Lizenztyp)
             Assert.Contains(Meldungen, Function(m) m.StartsWith("Lizenzfehler"))
+            Run(Sub() Forms.CodeRechner.LizenzdateiLöschen.PerformClick())
+            Assert.False(File.Exists(Datei))
+            Assert.Contains("Info: Die gespeicherte Lizenz wurde gelöscht.", Meldungen)
         Finally
             File.Delete(Datei)
         End Try
