@@ -248,6 +248,9 @@ Partial Public Class Liste
 
         PrintDialog1.Document = PrintDoc
         PrintDialog1.PrinterSettings = PrintDoc.PrinterSettings
+        ' Mono's print dialog and preview leave their own print controller in PrintDoc, so that a
+        ' later preview prints or a later print only previews; each puts back the one it found.
+        Dim Druckablauf As PrintController = PrintDoc.PrintController
         ' Both outcomes reassign the settings and rerun the width check, so the warning row stays
         ' in step with the printer that is set.
         If PrintDialog1.ShowDialog = DialogResult.OK Then
@@ -257,6 +260,7 @@ Partial Public Class Liste
             PrintDoc.PrinterSettings = PrintDialog1.PrinterSettings
             SpaltenBreitenErmitteln()
         End If
+        PrintDoc.PrintController = Druckablauf
     End Sub
     Private Sub Btn_Vorschau_Click(sender As Object, e As EventArgs) Handles VorschauToolStripMenuItem.Click
 
@@ -272,7 +276,9 @@ Partial Public Class Liste
 
             PrintPreviewDialog1.WindowState = FormWindowState.Maximized
             PrintPreviewDialog1.Document = PrintDoc
+            Dim Druckablauf As PrintController = PrintDoc.PrintController ' for Mono, as in DruckerAuswählen
             PrintPreviewDialog1.ShowDialog()
+            PrintDoc.PrintController = Druckablauf
         End If
 
         Exit Sub

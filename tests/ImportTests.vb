@@ -114,6 +114,8 @@ Public Class ImportTests
                 Assert.True(Forms.CodeRechner.Enabled)
                 Assert.Equal(FormWindowState.Normal, Forms.CodeRechner.WindowState)
                 Assert.Equal(3, Forms.CodeRechner.ComboBox1Leser.Items.Count)
+                Forms.CodeRechner.ComboBox2Code_DropDown()
+                Forms.CodeRechner.ComboBox2Code.SelectedItem = Forms.CodeRechner.hex10
             End Sub)
         ' Afterwards the main window converts a code typed into the input field's place.
         Tippen(Forms.CodeRechner.TextBoxEingabe, "0123ABCDEF")

@@ -105,12 +105,15 @@ Public Class ListeTests
     End Sub
 
     <Fact>
-    Public Sub Drucken_erzeugt_ein_PDF_auf_dem_Standarddrucker()
+    Public Sub Drucken_nach_der_Vorschau_erzeugt_ein_PDF_auf_dem_Standarddrucker()
         ' CUPS-PDF writes to ~/PDF of the printing user, as the passwd file names that home.
         Dim Heim As String = File.ReadAllLines("/etc/passwd").Select(Function(z) z.Split(":"c)).First(Function(f) f(0) = Environment.UserName)(5)
         Dim PDFOrdner As String = Path.Combine(Heim, "PDF")
         Dim Vorher As Integer = If(Directory.Exists(PDFOrdner), Directory.GetFiles(PDFOrdner, "*.pdf").Length, 0)
-        Run(Sub() Forms.Liste.DruckenToolStripMenuItem.PerformClick())
+        Run(Sub()
+                Forms.Liste.VorschauToolStripMenuItem.PerformClick()
+                Forms.Liste.DruckenToolStripMenuItem.PerformClick()
+            End Sub)
         Dim Ende As Date = Now.AddSeconds(30)
         While Now < Ende AndAlso Not (Directory.Exists(PDFOrdner) AndAlso Directory.GetFiles(PDFOrdner, "*.pdf").Length > Vorher)
             Threading.Thread.Sleep(500)

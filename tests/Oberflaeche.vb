@@ -3,7 +3,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Runs test code on one UI thread with a message loop, as the program does, and answers the
-''' program's message boxes, input boxes and file dialogs the way a user would.
+''' program's message boxes, input boxes and file dialogs the way a user would, and closes a
+''' print preview.
 ''' </summary>
 Public Module Oberflaeche
     Private ReadOnly Gestartet As New ManualResetEvent(False)
@@ -112,6 +113,9 @@ Public Module Oberflaeche
                 ' The input box of the Visual Basic runtime is a plain form with a text box.
                 Fenster.Controls.OfType(Of TextBox)().First().Text = If(Eingaben.Count > 0, Eingaben.Dequeue(), "")
                 Fenster.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+            ElseIf TypeOf Fenster Is PrintPreviewDialog Then
+                ' Closed once it has made its pages, as a user closes it after looking at them.
+                If Feld(CType(Fenster, PrintPreviewDialog).PrintPreviewControl, "page_infos") IsNot Nothing Then Fenster.Close()
             ElseIf Dateinamen.Count > 0 AndAlso Feld(Fenster, "owner") IsNot Nothing AndAlso TypeOf Feld(Fenster, "owner") Is FileDialog Then
                 Dim Dialog As FileDialog = CType(Feld(Fenster, "owner"), FileDialog)
                 CType(Feld(Dialog, "fileNameComboBox"), ComboBox).Text = Dateinamen.Dequeue()
