@@ -93,8 +93,9 @@ Partial Public Class Import_Dialog
         CodeRechner.EinstellungenMI.Enabled = True
         CodeRechner.ShowInTaskbar = True
         ' Mono recreates the controls in reverse stacking order here, so TextBoxDummi covered the
-        ' input field; bringing each to the front from the last to the first restores the order.
-        For Each Element As Control In CodeRechner.Controls.Cast(Of Control)().Reverse().ToList() : Element.BringToFront() : Next
+        ' input field and the text box the PIN digits' arrows; bringing each to the front from the
+        ' last to the first restores the order.
+        For Each Element As Control In CodeRechner.NumericUpDownGen.Controls.Cast(Of Control)().Concat(CodeRechner.Controls.Cast(Of Control)()).Reverse().ToList() : Element.BringToFront() : Next
         Liste.ShowInTaskbar = True
         CodeRechner.Timer1.Enabled = False
         CodeRechner.Counter.Visible = True
