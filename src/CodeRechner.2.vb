@@ -178,6 +178,9 @@ Partial Public Class CodeRechner
         Static Geladen As Boolean
         If Geladen Then Exit Sub
         Geladen = True
+        ' Mono raises Draw for an owner-drawn balloon, which nothing handles, so no tooltip showed;
+        ' Windows ignores OwnerDraw for a balloon and draws it itself.
+        ToolTip1.OwnerDraw = False
 
         ' The wait window stays open and this form stays disabled until MyBase_Shown re-enables it
         ' and closes the window, so no input arrives during the licence checks.
