@@ -652,6 +652,7 @@ Partial Public Class CodeRechner
         ' Closing the menu restarts Timer1 and cancels any pending auto-hide.
         Timer1.Enabled = True
         Timer2.Enabled = False
+        nitimer = 0
     End Sub
 
     Private Sub NotifyIconMouseclick() Handles NotifyIcon.MouseClick
@@ -674,11 +675,11 @@ Partial Public Class CodeRechner
 
     Private Sub NotifyIconMouseHover() Handles NotifyIconMenuStrip.MouseHover
         Timer2.Enabled = False
+        nitimer = 0
     End Sub
 
     Private Sub Timer2Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
-        ' nitimer is reset only when the menu is hidden here, not when Timer2 is stopped. Ticks
-        ' from earlier interrupted countdowns therefore still count toward nitim.
+        ' nitimer is reset whenever the countdown stops, so each countdown starts from 0.
         nitimer += 1
         ' This is an equality test. The menu hides once the count reaches nitim exactly. If
         ' nitimer is already past nitim, or nitim is 0 or less, it never matches.

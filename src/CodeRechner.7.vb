@@ -401,251 +401,251 @@ L44:
 L45:
 4046:
         GoTo L47
-' This handler checks the values in file order. At the first value it flags, it writes that
-' value's default into the settings and jumps back to the label just after its normal assignment,
-' so the remaining lines are still read.
+' This handler finds the failed value by its line number (Erl), writes that value's default into
+' the settings and resumes at the label just after its normal assignment, so the remaining lines
+' are still read and a later failure comes here again.
 L46:
 5000:
         ' Überprüfen auf NULL-Wert unter Einstellungen im Kopie-Übernahmemodus
 
-        If Not IsNumeric(iAWW) Then
+        If Erl() = 4000 Then
             ' These defaults must stay equal to the fallbacks in the range checks above. For
             ' example, AutoCursor, Lfd, Nr, Name, IK2 and NotifyIconShow fall back to 1 and
             ' NumUpDown to 20 in both places.
             My.Settings.Allgemeine_Warnungen = 0
             iAWW = 0
-            GoTo L0
+            Resume L0
         End If
-        If Not IsNumeric(iLÖ) Then
+        If Erl() = 4001 Then
             My.Settings.ListeÖffnen = 0
             iLÖ = 0
-            GoTo L1
+            Resume L1
         End If
-        If Not IsNumeric(iCB) Then
+        If Erl() = 4002 Then
             My.Settings.CheckBox = 0
             iCB = 0
-            GoTo L2
+            Resume L2
         End If
-        If Not IsNumeric(iAc) Then
+        If Erl() = 4003 Then
             My.Settings.AutoCursor = 1
             iAc = 1
-            GoTo L3
+            Resume L3
         End If
-        If Not IsNumeric(iFA) Then
+        If Erl() = 4004 Then
             My.Settings.NumUpDown = 20
             iFA = 20
-            GoTo L4
+            Resume L4
         End If
-        If Not IsNumeric(iLfd) Then
+        If Erl() = 4005 Then
             My.Settings.Lfd = 1
             iLfd = 1
-            GoTo L5
+            Resume L5
         End If
-        If Not IsNumeric(iNr) Then
+        If Erl() = 4006 Then
             My.Settings.Nr = 1
             iNr = 1
-            GoTo L6
+            Resume L6
         End If
-        If Not IsNumeric(iName) Then
+        If Erl() = 4007 Then
             My.Settings.Name = 1
             iName = 1
-            GoTo L7
+            Resume L7
         End If
-        If Not IsNumeric(iHex10) Then
+        If Erl() = 4008 Then
             My.Settings.Hex10 = 0
             iHex10 = 0
-            GoTo L8
+            Resume L8
         End If
-        If Not IsNumeric(iIK2) Then
+        If Erl() = 4009 Then
             My.Settings.IK2 = 1
             iIK2 = 1
-            GoTo L9
+            Resume L9
         End If
-        If Not IsNumeric(iIK3) Then
+        If Erl() = 4010 Then
             My.Settings.IK3 = 0
             iIK3 = 0
-            GoTo L10
+            Resume L10
         End If
-        If Not IsNumeric(iZK) Then
+        If Erl() = 4011 Then
             My.Settings.ZK = 0
             iZK = 0
-            GoTo L11
+            Resume L11
         End If
-        If Not IsNumeric(iHex8) Then
+        If Erl() = 4012 Then
             My.Settings.Hex8 = 0
             iHex8 = 0
-            GoTo L12
+            Resume L12
         End If
-        If Not IsNumeric(iDorma) Then
+        If Erl() = 4013 Then
             My.Settings.Dorma = 0
             iDorma = 0
-            GoTo L13
+            Resume L13
         End If
-        If Not IsNumeric(i34) Then
+        If Erl() = 4014 Then
             My.Settings.W34 = 0
             i34 = 0
-            GoTo L14
+            Resume L14
         End If
-        If Not IsNumeric(i32) Then
+        If Erl() = 4015 Then
             My.Settings.W32 = 0
             i32 = 0
-            GoTo L15
+            Resume L15
         End If
-        If Not IsNumeric(i26) Then
+        If Erl() = 4016 Then
             My.Settings.W26 = 0
             i26 = 0
-            GoTo L16
+            Resume L16
         End If
-        If Not IsNumeric(iTM) Then
+        If Erl() = 4017 Then
             My.Settings.TM = 0
             iTM = 0
-            GoTo L17
+            Resume L17
         End If
-        If Not IsNumeric(iMSBMC) Then
+        If Erl() = 4018 Then
             My.Settings.MSBMC = 0
             iMSBMC = 0
-            GoTo L18
+            Resume L18
         End If
-        If Not IsNumeric(iLSBMC) Then
+        If Erl() = 4019 Then
             My.Settings.LSBMC = 0
             iLSBMC = 0
-            GoTo L19
+            Resume L19
         End If
-        If Not IsNumeric(iMSBMD) Then
+        If Erl() = 4020 Then
             My.Settings.MSBMD = 0
             iMSBMD = 0
-            GoTo L20
+            Resume L20
         End If
-        If Not IsNumeric(iLSBMD) Then
+        If Erl() = 4021 Then
             My.Settings.LSBMD = 0
             iLSBMD = 0
-            GoTo L21
+            Resume L21
         End If
-        If Not IsNumeric(iISMD) Then
+        If Erl() = 4022 Then
             My.Settings.ISMD = 0
             iISMD = 0
-            GoTo L22
+            Resume L22
         End If
-        ' The two text values are checked by content, not with IsNumeric. A value outside the list
-        ' is replaced, and reading resumes at the matching label.
-        If (iCSV_Erweiterung = "csv" Or iCSV_Erweiterung = "txt") Then
+        ' A text value fails only when its line is missing. It is then replaced, and reading
+        ' resumes at the matching label.
+        If (Erl() <> 4023 Or iCSV_Erweiterung = "csv" Or iCSV_Erweiterung = "txt") Then
             iCSV_Erweiterung = iCSV_Erweiterung
         Else
             My.Settings.CSV_Erweiterung = "csv"
             iCSV_Erweiterung = "csv"
-            GoTo L23
+            Resume L23
         End If
-        If (iCSV_Trenner = "." Or iCSV_Trenner = "," Or iCSV_Trenner = ";" Or iCSV_Trenner = "TAB" Or iCSV_Trenner = "Space" Or iCSV_Trenner = "|") Then
+        If (Erl() <> 4024 Or iCSV_Trenner = "." Or iCSV_Trenner = "," Or iCSV_Trenner = ";" Or iCSV_Trenner = "TAB" Or iCSV_Trenner = "Space" Or iCSV_Trenner = "|") Then
             iCSV_Trenner = iCSV_Trenner
         Else
             My.Settings.CSV_Trenner = ";"
             iCSV_Trenner = ";"
-            GoTo L24
+            Resume L24
         End If
-        If Not IsNumeric(iNotifyIconShow) Then
+        If Erl() = 4025 Then
             My.Settings.NotifyIconShow = 1
             iNotifyIconShow = 1
-            GoTo L25
+            Resume L25
         End If
-        If Not IsNumeric(iStandardEM) Then
+        If Erl() = 4026 Then
             My.Settings.StandardEM = 0
             iStandardEM = 0
-            GoTo L26
+            Resume L26
         End If
-        If Not IsNumeric(iStandardxxx) Then
+        If Erl() = 4027 Then
             My.Settings.Standard_xxx = 0
             iStandardxxx = 0
-            GoTo L27
+            Resume L27
         End If
-        If Not IsNumeric(iStandardMC) Then
+        If Erl() = 4028 Then
             My.Settings.StandardMC = 0
             iStandardMC = 0
-            GoTo L28
+            Resume L28
         End If
-        If Not IsNumeric(iStandardMD) Then
+        If Erl() = 4029 Then
             My.Settings.StandardMD = 0
             iStandardMD = 0
-            GoTo L29
+            Resume L29
         End If
-        If Not IsNumeric(iUpdates) Then
+        If Erl() = 4030 Then
             My.Settings.Updates = 0
             iUpdates = 0
-            GoTo L30
+            Resume L30
         End If
-        If Not IsNumeric(iZXUA) Then
+        If Erl() = 4031 Then
             My.Settings.ZXUA = 0
             iZXUA = 0
-            GoTo L31
+            Resume L31
         End If
-        If Not IsNumeric(iHTS) Then
+        If Erl() = 4032 Then
             My.Settings.HTS = 0
             iHTS = 0
-            GoTo L32
+            Resume L32
         End If
-        If Not IsNumeric(iISMC) Then
+        If Erl() = 4033 Then
             My.Settings.ISMC = 0
             iISMC = 0
-            GoTo L33
+            Resume L33
         End If
-        If Not IsNumeric(iIK2_10) Then
+        If Erl() = 4034 Then
             My.Settings.IK2_10 = 0
             iIK2_10 = 0
-            GoTo L34
+            Resume L34
         End If
-        If Not IsNumeric(iIK3_10) Then
+        If Erl() = 4035 Then
             My.Settings.IK3_10 = 0
             iIK3_10 = 0
-            GoTo L35
+            Resume L35
         End If
-        If Not IsNumeric(iZK_16) Then
+        If Erl() = 4036 Then
             My.Settings.ZK_16 = 0
             iZK_16 = 0
-            GoTo L36
+            Resume L36
         End If
-        If Not IsNumeric(iDublettenalarm) Then
+        If Erl() = 4037 Then
             My.Settings.Dublettenalarm = 0
             iDublettenalarm = 0
-            GoTo L37
+            Resume L37
         End If
-        If Not IsNumeric(iPinX) Then
+        If Erl() = 4038 Then
             My.Settings.PinX = 0
             iPinX = 0
-            GoTo L38
+            Resume L38
         End If
-        If Not IsNumeric(iAutofocus) Then
+        If Erl() = 4039 Then
             My.Settings.Autofocus = 0
             iAutofocus = 0
-            GoTo L39
+            Resume L39
         End If
-        If Not IsNumeric(iSV_SI) Then
+        If Erl() = 4040 Then
             My.Settings.SV_SI = 0
             iSV_SI = 0
-            GoTo L40
+            Resume L40
         End If
-        If Not IsNumeric(iSV_Minus) Then
+        If Erl() = 4041 Then
             My.Settings.SV_Minus = 0
             iSV_Minus = 0
-            GoTo L41
+            Resume L41
         End If
-        If Not IsNumeric(iDubletteNr) Then
+        If Erl() = 4042 Then
             My.Settings.DubletteNr = 0
             iDubletteNr = 0
-            GoTo L42
+            Resume L42
         End If
-        If Not IsNumeric(iDubletteCode) Then
+        If Erl() = 4043 Then
             My.Settings.DubletteCode = 0
             iDubletteCode = 0
-            GoTo L43
+            Resume L43
         End If
-        If Not IsNumeric(iDublettePin) Then
+        If Erl() = 4044 Then
             My.Settings.DublettePin = 0
             iDublettePin = 0
-            GoTo L44
+            Resume L44
         End If
-        If Not IsNumeric(iListenSpaltenSortierung) Then
+        If Erl() = 4045 Then
             My.Settings.ListenSpaltenSortierung = 0
             iListenSpaltenSortierung = 0
-            GoTo L45
+            Resume L45
         End If
 
 ' Reached after the last line is read, or when the handler flags no value. The settings are saved

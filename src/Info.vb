@@ -185,7 +185,7 @@ Ende:
         'Nachricht
         If sBody.Length > 0 Then
             'Parameter anfügen
-            AddMailParam(sAllParam, "body=" & sBody.Replace(vbLf, "%0d").Replace(vbCr, "%0a"))
+            AddMailParam(sAllParam, "body=" & sBody.Replace(vbCr, "%0d").Replace(vbLf, "%0a"))
         End If
         Process.Start("mailto: " & sRecipient & sAllParam)
     End Sub

@@ -44,6 +44,42 @@ Public Class EinstellungenTests
     End Sub
 
     <Fact>
+    Public Sub Eistellungen_laden_setzt_für_unlesbare_oder_fehlende_Zeilen_den_Standard_und_liest_weiter()
+        Dim Datei As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Code-Rechner.ini")
+        Run(Sub() Forms.CodeRechner.Eistellungen_speichern())
+        Dim Vorher As String() = File.ReadAllLines(Datei)
+        Try
+            Dim Zeilen As String() = CType(Vorher.Clone(), String())
+            Zeilen(4) = "x" : Zeilen(10) = "1" : Zeilen(31) = "y" : Zeilen(32) = "1"
+            File.WriteAllLines(Datei, Zeilen)
+            Run(Sub()
+                    Einstellungen.NumUpDown = 5 : Einstellungen.IK3 = 0 : Einstellungen.ZXUA = 1 : Einstellungen.HTS = 0
+                    Forms.CodeRechner.Eistellungen_laden()
+                End Sub)
+            Assert.Equal(20D, Einstellungen.NumUpDown)
+            Assert.Equal(1, Einstellungen.IK3)
+            Assert.Equal(0, Einstellungen.ZXUA)
+            Assert.Equal(1, Einstellungen.HTS)
+            ' A file from an older version ends early: the missing lines get their defaults.
+            File.WriteAllLines(Datei, Vorher.Take(40))
+            Run(Sub()
+                    Einstellungen.SV_SI = 1
+                    Forms.CodeRechner.Eistellungen_laden()
+                End Sub)
+            Assert.Equal(0, Einstellungen.SV_SI)
+            Assert.Equal(46, File.ReadAllLines(Datei).Length)
+            ' No readable file at all (a folder in its place): loading keeps the settings.
+            File.Delete(Datei) : Directory.CreateDirectory(Datei)
+            Run(Sub() Forms.CodeRechner.Eistellungen_laden())
+            Assert.Equal(0, Einstellungen.SV_SI)
+        Finally
+            If Directory.Exists(Datei) Then Directory.Delete(Datei)
+            File.WriteAllLines(Datei, Vorher)
+            Run(Sub() Forms.CodeRechner.Eistellungen_laden())
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Lizenzeingabe_speichert_die_Zeile_die_Prüfung_lehnt_sie_hier_ab_und_Löschen_entfernt_sie()
         Dim Datei As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Code-Rechner.liz")
         Dim Zeile As String = "AB128CDEF0123456789ABCDEF0123456789012345"
