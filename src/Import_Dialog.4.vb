@@ -540,14 +540,15 @@ Partial Public Class Import_Dialog
 
     ''' <summary>
     ''' An empty field is refilled with TZ7 so the user sees that no separator is set. Any other
-    ''' text enables Start here without the length or format checks done in TrennCB_TextChanged.
+    ''' text enables Start here, once a code format is chosen, without the length or format checks
+    ''' done in TrennCB_TextChanged.
     ''' </summary>
     Private Sub TrennCB_Leave() Handles TrennzeichenCB.Leave
 
         If TrennzeichenCB.Text = "" Or TrennzeichenCB.Text = TZ7 Then
             TrennzeichenCB.Text = TZ7
             ImportStartButton.Enabled = False
-        Else
+        ElseIf Not CodeCB.Text = StartText Then
             ImportStartButton.Enabled = True
         End If
 

@@ -2,9 +2,9 @@ Partial Public Class Import_Dialog
     Inherits System.Windows.Forms.Form
 
     Private Sub CodeCB_DropDownClosed() Handles CodeCB.DropDownClosed
-        ' Is and IsNot compare object references, not string contents, so each test in this
+        ' The text is compared by content. Is compares object references, so each Is test in this
         ' handler matches only the very string or object instance that was added to the list.
-        If CodeCB.Text IsNot StartText And CodeCB.Text IsNot "" Then
+        If CodeCB.Text <> StartText And CodeCB.Text <> "" Then
 
             ' This works only while the file-type list holds the same objects as the excel, csv
             ' and txt fields.

@@ -193,7 +193,8 @@ Partial Public Class Import_Dialog
 
     ''' <summary>
     ''' Reads the first worksheet of the chosen workbook, one row per card, from ErsteZeileTB down
-    ''' to UsedRange.Rows.Count inclusive.
+    ''' to the last row of UsedRange inclusive. As in CSV_Sub, a runtime error stops the rest of the
+    ''' import and logs one message; the workbook is closed and Excel quit either way.
     ''' </summary>
     Private Sub Excel_Sub()
         Dim APP As New Excel.Application()
@@ -202,6 +203,7 @@ Partial Public Class Import_Dialog
 
         WBX = APP.Workbooks.Open(FileDir & Trenner & FileNameX.ToString)
         WSX = DirectCast(WBX.Worksheets(1), Excel.Worksheet)
+        On Error GoTo 4000
 
         Dim CodeAdressTextX As String
         Dim NummerAdressTextX As String
@@ -260,7 +262,7 @@ Partial Public Class Import_Dialog
             MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & CodeZeile - 1 & ImportIgnoreText_21
         End If
 
-        For z As Integer = CodeZeile To WSX.UsedRange.Rows.Count
+        For z As Integer = CodeZeile To WSX.UsedRange.Row + WSX.UsedRange.Rows.Count - 1
             ImportErrorAufgetreten = 0
             ImportWarnungAufgetreten = 0
 
@@ -275,17 +277,17 @@ Partial Public Class Import_Dialog
 
                 If NummerCheckBox.CheckState = CheckState.Checked Then
                     NummerAdressTextX = NummerSpalteAlpha & CStr(z)
-                    My.Forms.CodeRechner.TextBoxNr.Text = CStr(WSX(NummerAdressTextX).Value.ToString)
+                    My.Forms.CodeRechner.TextBoxNr.Text = CStr(WSX(NummerAdressTextX).Value)
                 End If
 
                 If NameCheckBox.CheckState = CheckState.Checked Then
                     NameAdressTextX = NameSpalteAlpha & CStr(z)
-                    My.Forms.CodeRechner.TextBoxName.Text = CStr(WSX(NameAdressTextX).Value.ToString)
+                    My.Forms.CodeRechner.TextBoxName.Text = CStr(WSX(NameAdressTextX).Value)
                 End If
 
                 If PinCheckBox.CheckState = CheckState.Checked Then
                     PinAdressTextX = PinSpalteAlpha & CStr(z)
-                    My.Forms.CodeRechner.TextBoxPin.Text = CStr(WSX(PinAdressTextX).Value.ToString)
+                    My.Forms.CodeRechner.TextBoxPin.Text = CStr(WSX(PinAdressTextX).Value)
                 End If
 
                 ' The computation reports through ImportWarnungAufgetreten and
@@ -319,13 +321,18 @@ ImportError:
 
             ImportErrorZaehler += 1
             MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportText2_11 & z & ImportText2_2
+            ImportTextWarnFuell = ""
 
 
 ImportWeiter:
             MitteilungenTextBox.SelectionStart = MitteilungenTextBox.Text.Length
             MitteilungenTextBox.ScrollToCaret()
         Next
+        GoTo 5000
 
+4000: 'Errors in den Berechnungen!!!
+        MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportRechnenErrorText_1
+5000:
         WBX.Close()
         APP.UserControl = True
         APP.Quit()
@@ -352,7 +359,7 @@ ImportWeiter:
         Dim zeilenX As String() = IO.File.ReadAllLines(IchFileName, System.Text.Encoding.Default)
 
         ' A file whose first line is empty ends the import without a message.
-        If Len(zeilenX(0)) = 0 Or MeineFileLinesX = 0 Then
+        If MeineFileLinesX = 0 OrElse Len(zeilenX(0)) = 0 Then
             GoTo 5000
         End If
 
@@ -487,6 +494,7 @@ ImportWeiter:
 
             ImportErrorZaehler += 1
             MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportText2_11 & z & ImportText2_2
+            ImportTextWarnFuell = ""
 2000:
             MitteilungenTextBox.SelectionStart = MitteilungenTextBox.Text.Length
             MitteilungenTextBox.ScrollToCaret()
@@ -508,7 +516,7 @@ ImportWeiter:
         Dim MeineFileLinesX As Integer = System.IO.File.ReadLines(IchFileName).Count()
         Dim zeilenX As String() = IO.File.ReadAllLines(IchFileName, System.Text.Encoding.Default)
 
-        If Len(zeilenX(0)) = 0 Or MeineFileLinesX = 0 Then
+        If MeineFileLinesX = 0 OrElse Len(zeilenX(0)) = 0 Then
             GoTo 5000
         End If
 
@@ -543,6 +551,7 @@ ImportWeiter:
 1000:
             ImportErrorZaehler += 1
             MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportText2_11 & z & ImportText2_2
+            ImportTextWarnFuell = ""
 
 
 2000:

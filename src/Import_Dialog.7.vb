@@ -47,7 +47,7 @@ Partial Public Class Import_Dialog
         Dim Line = File.ReadLines(strFILEPATH).Count
         Dim Zeilen_Inhalt() As String
         Zeilen_Inhalt = File.ReadAllLines(strFILEPATH, System.Text.Encoding.Default)
-        Dim TextLaenge As Integer = Len(Zeilen_Inhalt(0))
+        Dim TextLaenge As Integer = If(Line = 0, 0, Len(Zeilen_Inhalt(0)))
 
         If TextLaenge = 0 Or Line = 0 Then 'Programm beenden wenn Datei leer!
             GoTo 5000
@@ -131,6 +131,7 @@ Partial Public Class Import_Dialog
 1000:
             ImportErrorZaehler += 1
             MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportText2_11 & strLineNo & ImportText2_2
+            ImportTextWarnFuell = ""
 2000:
             ' Moving the caret to the end and scrolling keeps the latest message visible after
             ' each record.
@@ -361,6 +362,7 @@ Partial Public Class Import_Dialog
 1000:
                 ImportErrorZaehler += 1
                 MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportText2_12 & DurchlaufZaehler & ImportText2_2
+                ImportTextWarnFuell = ""
 2000:
                 MitteilungenTextBox.SelectionStart = MitteilungenTextBox.Text.Length
                 MitteilungenTextBox.ScrollToCaret()

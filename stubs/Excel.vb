@@ -135,7 +135,9 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property UsedRange As Range
             Get
-                Return New Range(Me, New Point(1, 1), New Point(Math.Max(LastColumn, 1), Math.Max(LastRow, 1)))
+                ' From the first used cell to the last, as in Excel.
+                If _cells.Count = 0 Then Return New Range(Me, New Point(1, 1), New Point(1, 1))
+                Return New Range(Me, New Point(_cells.Keys.Min(Function(p) p.X), _cells.Keys.Min(Function(p) p.Y)), New Point(LastColumn, LastRow))
             End Get
         End Property
 
@@ -186,9 +188,11 @@ Namespace Microsoft.Office.Interop.Excel
             End Set
         End Property
 
+        ' An empty cell's value is Nothing, as in Excel.
         Public Property Value As Object
             Get
-                Return _sheet.CellValue(_first.Y, _first.X)
+                Dim v As String = _sheet.CellValue(_first.Y, _first.X)
+                Return If(v = "", Nothing, v)
             End Get
             Set(value As Object)
                 _sheet.CellValue(_first.Y, _first.X) = If(value Is Nothing, "", value.ToString)
@@ -198,6 +202,12 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property Text As String
             Get
                 Return _sheet.CellValue(_first.Y, _first.X)
+            End Get
+        End Property
+
+        Public ReadOnly Property Row As Integer
+            Get
+                Return _first.Y
             End Get
         End Property
 

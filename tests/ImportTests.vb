@@ -72,6 +72,11 @@ Public Class ImportTests
         Run(Sub()
                 D.TrennzeichenCB.SelectedIndex = Trennzeichen
                 Auslösen(D.TrennzeichenCB, "OnDropDownClosed")
+                ' No code format chosen yet: leaving the separator or closing the code list keeps Start off.
+                Auslösen(D.TrennzeichenCB, "OnLeave")
+                Auslösen(D.CodeCB, "OnDropDownClosed")
+                Assert.Equal(D.StartText, D.CodeCB.Text)
+                Assert.False(D.ImportStartButton.Enabled)
             End Sub)
         Assert.Equal(Erwartet, Importieren(D, Forms.CodeRechner.hex10, {"2", "3", "1", "2"}))
         Schließen(D)
@@ -91,6 +96,20 @@ Public Class ImportTests
         Mappe.SaveAs(Datei)
         Dim D = Öffnen(Function(Dialog) Dialog.excel, Datei)
         Assert.Equal(Erwartet, Importieren(D, Forms.CodeRechner.hex10, {"2", "C", "A", "B"}))
+        Schließen(D)
+        ' A sheet whose used area starts lower down, with an empty name cell: every row is read.
+        Mappe = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add()
+        Blatt = Mappe.Worksheets(1)
+        For Zeile = 0 To 2
+            Dim Werte = Erwartet(Zeile).Split("|"c)
+            Blatt.Cells(Zeile + 3, 1) = Werte(0)
+            If Zeile <> 1 Then Blatt.Cells(Zeile + 3, 2) = Werte(1)
+            Blatt.Cells(Zeile + 3, 3) = Werte(2)
+        Next
+        Mappe.SaveAs(Datei)
+        Run(Sub() Forms.CodeRechner.Liste_Kopfzeile())
+        D = Öffnen(Function(Dialog) Dialog.excel, Datei)
+        Assert.Equal({Erwartet(0), "8|Benutzer 008|00000000BB", Erwartet(2)}, Importieren(D, Forms.CodeRechner.hex10, {"3", "C", "A", "B"}))
         Schließen(D)
     End Sub
 
