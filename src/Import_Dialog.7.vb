@@ -312,9 +312,9 @@ Partial Public Class Import_Dialog
                 End_If_Text = InStr(End_If_Text, Clipboard.GetText(), fConverted_KeyText, CompareMethod.Binary)
                 If NameCheckBox.CheckState = CheckState.Checked Then
                     ' The name is re-decoded: its characters are turned back into ANSI bytes and
-                    ' read as UTF-8, which turns text like "Ã¼" back into "ü". Only the name gets
-                    ' this treatment.
-                    CodeRechner.TextBoxName.Text = CleanTranslation2(Mid$(Clipboard.GetText(), End_If_Text + 8, InStr(End_If_Text + 8, Clipboard.GetText(), fConverted_EndIF, 0) - (End_If_Text + 8)))
+                    ' read as UTF-8, which turns text like "Ã¼" back into "ü", and XML escapes
+                    ' such as "&amp;" become their characters. Only the name gets this treatment.
+                    CodeRechner.TextBoxName.Text = Net.WebUtility.HtmlDecode(CleanTranslation2(Mid$(Clipboard.GetText(), End_If_Text + 8, InStr(End_If_Text + 8, Clipboard.GetText(), fConverted_EndIF, 0) - (End_If_Text + 8))))
                 End If
 
                 End_If_Text = InStr(End_If_Text, Clipboard.GetText(), fConverted_Pincode, CompareMethod.Binary)

@@ -74,6 +74,9 @@ L1: '2000:
         xlAPP.DisplayAlerts = False ' Meldungen werden NIE angezeigt, sondern können vom Code als Standard gewählt werden!
         ErstellungExcel.ProgressBar1.Value = 16 'Laufleiste
         Dim xlWB As Microsoft.Office.Interop.Excel.Workbook = xlAPP.Workbooks.Add 'erstelleVariabelTypMicrosoftOfficeExcelWorkbookUndInitialisiereDiesenVariabelMitWert ' Nach öffnen der neuen Excel-Instanz, gleich eine neue Excel-Datei erzeugen.
+        ' Nothing else uses this instance, so its workbook is closed and Excel quit again.
+        xlWB.Close()
+        xlAPP.Quit()
     End Sub
 
 #Region "Menü"

@@ -17,12 +17,14 @@ Partial Public Class Liste
         TabelleListe_Cell_EndEdit()
 
 
-        Dim xlApp As New Excel.Application 'Excel starten
+        ' Excel failing to start lands at 2000 as well.
         On Error GoTo 2000
+        Dim xlApp As New Excel.Application 'Excel starten
         ' A grid with a single row is treated as empty, and the export stops before the save
         ' dialog.
         If TabelleListe.RowCount = 1 Then 'Wenn keine Zeilen, dann Kein Export möglich
             Leere_Liste()
+            xlApp.Quit()
             GoTo 2900 'Abbruch
         End If
 
@@ -591,6 +593,8 @@ Partial Public Class Liste
             WorkBook.Close()
             xlApp.UserControl = True
             xlApp.Quit() 'Schließt Excel ohne Abfrage
+            ' Both are closed now, so a handler below does not close them again.
+            WorkBook = Nothing : xlApp = Nothing
             Code_Rechner.ErstellungExcel.ProgressBar1.Value = 100
             Code_Rechner.ErstellungExcel.Close()
 
@@ -610,7 +614,7 @@ Partial Public Class Liste
             End Select
 
 
-        Else : GoTo 2900 'Abbruch
+        Else : xlApp.Quit() : GoTo 2900 'Abbruch
         End If
         ' Skips the error handlers once the export has finished or the user has answered.
         GoTo 2900 'Programmende
@@ -624,9 +628,9 @@ Partial Public Class Liste
         Code_Rechner.CodeRechner.Typ = 16
         Code_Rechner.CodeRechner.Titel = "Fehler!"
         Code_Rechner.CodeRechner.Msg_Box()
-        WorkBook.Close()
-        xlApp.UserControl = True
-        xlApp.Quit() 'Schließt Excel ohne Abfrage
+        If WorkBook IsNot Nothing Then WorkBook.Close()
+        If xlApp IsNot Nothing Then xlApp.UserControl = True
+        If xlApp IsNot Nothing Then xlApp.Quit() 'Schließt Excel ohne Abfrage
         ' Each handler ends by jumping to 2900 so it never falls through into the next handler.
         GoTo 2900
 2100:    'Error
@@ -642,9 +646,9 @@ Partial Public Class Liste
         ' has just told the user, and set back to Normal afterwards.
         WindowState = FormWindowState.Minimized
         Code_Rechner.CodeRechner.WindowState = FormWindowState.Minimized
-        WorkBook.Close()
-        xlApp.UserControl = True
-        xlApp.Quit() 'Schließt Excel ohne Abfrage
+        If WorkBook IsNot Nothing Then WorkBook.Close()
+        If xlApp IsNot Nothing Then xlApp.UserControl = True
+        If xlApp IsNot Nothing Then xlApp.Quit() 'Schließt Excel ohne Abfrage
         WindowState = FormWindowState.Normal
         Code_Rechner.CodeRechner.WindowState = FormWindowState.Normal
         GoTo 2900
@@ -655,9 +659,9 @@ Partial Public Class Liste
         Code_Rechner.CodeRechner.Typ = 16
         Code_Rechner.CodeRechner.Titel = "Fehler!"
         Code_Rechner.CodeRechner.Msg_Box()
-        WorkBook.Close()
-        xlApp.UserControl = True
-        xlApp.Quit() 'Schließt Excel ohne Abfrage
+        If WorkBook IsNot Nothing Then WorkBook.Close()
+        If xlApp IsNot Nothing Then xlApp.UserControl = True
+        If xlApp IsNot Nothing Then xlApp.Quit() 'Schließt Excel ohne Abfrage
         GoTo 2900
 2900:    'Programmende
 

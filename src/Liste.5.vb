@@ -10,13 +10,14 @@ Partial Public Class Liste
     Private Sub Menü_ExcelKomplettSchmal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExcelKomplettSchmalToolStripMenuItem.Click
         ' Eingabe prüfen
         TabelleListe_Cell_EndEdit()
+        ' Until the save, any failure lands at 2000, whose message assumes Excel is missing. This
+        ' includes Excel failing to start.
+        On Error GoTo 2000
         Dim Objekt_ExcelListe As New Excel.Application
         Dim Mappe_ExcelListe As Excel.Workbook
-        ' Until the save, any failure lands at 2000, whose message assumes Excel is missing.
-        On Error GoTo 2000
         ' A grid with only one row counts as empty: the user is told, and nothing is written or
         ' saved.
-        If TabelleListe.RowCount = 1 Then Call Leere_Liste() : GoTo 2900
+        If TabelleListe.RowCount = 1 Then Call Leere_Liste() : Objekt_ExcelListe.Quit() : GoTo 2900
         Call ExcelversionErmitteln()
         ' Speicherort bestimmen 
         If SaveFileDialog.ShowDialog() = DialogResult.OK Then
@@ -113,6 +114,8 @@ Partial Public Class Liste
             Mappe_ExcelListe.Close()
             Objekt_ExcelListe.UserControl = True
             Objekt_ExcelListe.Quit()
+            ' Both are closed now, so a handler below does not close them again.
+            Mappe_ExcelListe = Nothing : Objekt_ExcelListe = Nothing
             With CodeRechner
                 .Meldung = "Erfolgreich exportiert nach: " & FileDir & Trenner & FileName.ToString & ControlChars.Cr _
                 & ControlChars.Cr & "Möchten Sie die eben erzeugte Datei öffnen?"
@@ -128,7 +131,7 @@ Partial Public Class Liste
                     Process.Start(FileDir & Trenner & FileName.ToString)
                 End If
             End With
-        Else : GoTo 2900
+        Else : Objekt_ExcelListe.Quit() : GoTo 2900
         End If
         ' Success and a cancelled dialog both leave through 2900, skipping the error handlers
         ' below.
@@ -141,9 +144,9 @@ Partial Public Class Liste
         CodeRechner.Typ = 16
         CodeRechner.Titel = "Fehler!"
         CodeRechner.Msg_Box()
-        Mappe_ExcelListe.Close()
-        Objekt_ExcelListe.UserControl = True
-        Objekt_ExcelListe.Quit()
+        If Mappe_ExcelListe IsNot Nothing Then Mappe_ExcelListe.Close()
+        If Objekt_ExcelListe IsNot Nothing Then Objekt_ExcelListe.UserControl = True
+        If Objekt_ExcelListe IsNot Nothing Then Objekt_ExcelListe.Quit()
         GoTo 2900
 2100:
         ' Bei Fehler 2100 = Abbruch 
@@ -160,9 +163,9 @@ Partial Public Class Liste
         ' save prompt can be reached. They are restored once Quit returns.
         Me.WindowState = FormWindowState.Minimized
         CodeRechner.WindowState = FormWindowState.Minimized
-        Mappe_ExcelListe.Close()
-        Objekt_ExcelListe.UserControl = True
-        Objekt_ExcelListe.Quit()
+        If Mappe_ExcelListe IsNot Nothing Then Mappe_ExcelListe.Close()
+        If Objekt_ExcelListe IsNot Nothing Then Objekt_ExcelListe.UserControl = True
+        If Objekt_ExcelListe IsNot Nothing Then Objekt_ExcelListe.Quit()
         Me.WindowState = FormWindowState.Normal
         CodeRechner.WindowState = FormWindowState.Normal
         GoTo 2900
@@ -173,9 +176,9 @@ Partial Public Class Liste
         CodeRechner.Typ = 16
         CodeRechner.Titel = "Fehler!"
         CodeRechner.Msg_Box()
-        Mappe_ExcelListe.Close()
-        Objekt_ExcelListe.UserControl = True
-        Objekt_ExcelListe.Quit()
+        If Mappe_ExcelListe IsNot Nothing Then Mappe_ExcelListe.Close()
+        If Objekt_ExcelListe IsNot Nothing Then Objekt_ExcelListe.UserControl = True
+        If Objekt_ExcelListe IsNot Nothing Then Objekt_ExcelListe.Quit()
         GoTo 2900
 2900:
         Exit Sub

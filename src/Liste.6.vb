@@ -20,12 +20,13 @@ Partial Public Class Liste
 
         TabelleListe_Cell_EndEdit()
 
-        Dim oApp As New excel.Application
-
+        ' Excel failing to start lands at ERR_ExcelFenster as well.
         On Error GoTo ERR_ExcelFenster
 
+        Dim oApp As New excel.Application
+
         ' A grid with a single row is treated as empty, and nothing is exported.
-        If TabelleListe.RowCount = 1 Then : Call Leere_Liste() : GoTo Ende
+        If TabelleListe.RowCount = 1 Then : Call Leere_Liste() : oApp.Quit() : GoTo Ende
 
         End If
 
@@ -129,6 +130,8 @@ StartExcelSpeichern:
             oBook.Close(Missing.Value, Missing.Value, Missing.Value)
             oApp.UserControl = True
             oApp.Quit()
+            ' Both are closed now, so a handler below does not close them again.
+            oBook = Nothing : oApp = Nothing
 
             CodeRechner.Meldung = "Erfolgreich exportiert nach: " & FileDir & Trenner & FileName.ToString & vbCr & vbCr & "Möchten Sie die eben erzeugte Datei öffnen?"
             CodeRechner.Titel = "Export komplett"
@@ -137,7 +140,7 @@ StartExcelSpeichern:
 
             If CodeRechner.Schaltfläche = System.Windows.Forms.DialogResult.Yes Then
                 ' If the file cannot be opened, only handler 2200 runs; the workbook and Excel are
-                ' closed there a second time.
+                ' already closed then.
                 On Error GoTo 2200
                 System.Diagnostics.Process.Start(FileDir & Trenner & FileName.ToString)
             End If
@@ -149,9 +152,9 @@ ERR_ExcelFenster:
             CodeRechner.Typ = vbCritical
             CodeRechner.Titel = "Fehler!"
             CodeRechner.Msg_Box()
-            oBook.Close(Missing.Value, Missing.Value, Missing.Value)
-            oApp.UserControl = True
-            oApp.Quit()
+            If oBook IsNot Nothing Then oBook.Close(Missing.Value, Missing.Value, Missing.Value)
+            If oApp IsNot Nothing Then oApp.UserControl = True
+            If oApp IsNot Nothing Then oApp.Quit()
             Exit Sub
 ERR_SpeicherFenster:
 2100:
@@ -166,9 +169,9 @@ ERR_SpeicherFenster:
             ' restored afterwards.
             WindowState = FormWindowState.Minimized
             CodeRechner.WindowState = FormWindowState.Minimized
-            oBook.Close(Missing.Value, Missing.Value, Missing.Value)
-            oApp.UserControl = True
-            oApp.Quit()
+            If oBook IsNot Nothing Then oBook.Close(Missing.Value, Missing.Value, Missing.Value)
+            If oApp IsNot Nothing Then oApp.UserControl = True
+            If oApp IsNot Nothing Then oApp.Quit()
             WindowState = FormWindowState.Normal
             CodeRechner.WindowState = FormWindowState.Normal
             Exit Sub
@@ -178,11 +181,12 @@ ERR_SpeicherFenster:
             CodeRechner.Typ = vbCritical
             CodeRechner.Titel = "Fehler!"
             CodeRechner.Msg_Box()
-            oBook.Close(Missing.Value, Missing.Value, Missing.Value)
-            oApp.UserControl = True
-            oApp.Quit()
+            If oBook IsNot Nothing Then oBook.Close(Missing.Value, Missing.Value, Missing.Value)
+            If oApp IsNot Nothing Then oApp.UserControl = True
+            If oApp IsNot Nothing Then oApp.Quit()
             Exit Sub
         Else
+            oApp.Quit()
             GoTo Ende
         End If
 Ende:
@@ -506,6 +510,8 @@ Ende:
         GoTo Ende
 ERR_TEXTDatei:
 2000:
+        ' An open file is closed, so it is not left locked.
+        If writer IsNot Nothing Then writer.Close()
         CodeRechner.Meldung = "Kein Scheibzugriff möglich, Datei in anderem Programm geöffnet?"
         CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler!"

@@ -31,7 +31,8 @@ Partial Public Class Liste
                 Dim Col8 As String = TabelleListe.Rows(iZähler).Cells(8).Value.ToString            ' {WinFEM} Keycode
                 Dim X2 As String = TabelleListe.Rows(iZähler).Cells(2).Value.ToString              ' Translation
                 Dim X2clean As String = ""
-                X2clean = CleanTranslation1(X2)
+                ' The name is free text, so characters such as & and < are escaped for the XML.
+                X2clean = CleanTranslation1(SecurityElement.Escape(X2))
                 Dim X3 As String = TabelleListe.Rows(iZähler).Cells(3).Value.ToString              ' Pincode
 
                 Zwischenablage = Zwischenablage & ("<AKey><No>" & X1 & "</No><GlobalNo>" & Col1 & "</GlobalNo><Keycode>" & Col8 & "</Keycode><KeyText>" & X2clean & "</KeyText><Pincode>" & X3 & "</Pincode><AlwaysValid>True</AlwaysValid></AKey>")
@@ -65,7 +66,7 @@ Partial Public Class Liste
                 Dim X1 As String = iZähler.ToString                                                ' Nummer
                 Dim X2 As String = TabelleListe.Rows(iZähler).Cells(2).Value.ToString              ' Translation
                 Dim X2clean As String = ""
-                X2clean = CleanTranslation1(X2)
+                X2clean = CleanTranslation1(SecurityElement.Escape(X2))
                 ' Apart from this column and the ISFormat flag, the layout matches the Keycode
                 ' export.
                 Dim Col23 As String = TabelleListe.Rows(iZähler).Cells(23).Value.ToString          ' {Winfem} ISKeycode
@@ -396,6 +397,7 @@ Partial Public Class Liste
                 InfoMenuItem.BackColor = SystemColors.Control
             End If
         End If
+        grafikobjekt.Dispose()
     End Sub
     Private Sub DruckenZeilenMarkieren_Click(sender As Object, e As EventArgs) Handles DruckenZeilenMarkieren.Click
         ' Bringe den Inhalt einer ggf. noch in einer Tabellenzelle liegenden Eingabe zur Wirkung
@@ -576,7 +578,12 @@ Partial Public Class Liste
 
         Exit Sub
 
+        grafikobjekt.Dispose()
+        Exit Sub
+
 6000:
+        ' The next preview or print starts at row 0 again.
+        DGVZeilenIndex = 0
         Exit Sub
 
     End Sub

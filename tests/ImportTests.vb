@@ -164,9 +164,9 @@ Public Class ImportTests
     Public Sub Winfem_Zwischenablage_erkennt_das_IK2_Format()
         Dim D = Öffnen(Function(Dialog) Dialog.winfemZwA)
         Run(Sub() Clipboard.SetText("<Keys><ISFormat>False</ISFormat>" &
-                                    "<AKey><No>1</No><GlobalNo>7</GlobalNo><Keycode>0000000000170</Keycode><KeyText>Anna</KeyText><Pincode>1111</Pincode><AlwaysValid>True</AlwaysValid></AKey>" &
+                                    "<AKey><No>1</No><GlobalNo>7</GlobalNo><Keycode>0000000000170</Keycode><KeyText>Anna &amp; Co</KeyText><Pincode>1111</Pincode><AlwaysValid>True</AlwaysValid></AKey>" &
                                     "<AKey><No>2</No><GlobalNo>8</GlobalNo><Keycode>0000000000187</Keycode><KeyText>Bert</KeyText><Pincode>2222</Pincode><AlwaysValid>True</AlwaysValid></AKey></Keys>"))
-        Assert.Equal({"7|Anna|00000000AA", "8|Bert|00000000BB"}, Importieren(D, D.IK2_3_Auto_ZWA, NrUndName:=True))
+        Assert.Equal({"7|Anna & Co|00000000AA", "8|Bert|00000000BB"}, Importieren(D, D.IK2_3_Auto_ZWA, NrUndName:=True))
         Schließen(D)
     End Sub
 End Class

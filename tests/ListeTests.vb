@@ -72,16 +72,20 @@ Public Class ListeTests
     Public Sub Winfem_Zwischenablage_und_PanelConfig_enthalten_jede_Zeile()
         Run(Sub()
                 Dim L = Forms.Liste
+                ' A name edited in the list with characters that XML escapes.
+                L.TabelleListe.Rows(3).Cells(2).Value = "Meier & Co <3>"
                 L.ExportAlsIK2ToolStripMenuItem.PerformClick()
                 Dim IK2 As String = Clipboard.GetText()
                 Assert.StartsWith("<Keys><ISFormat>False</ISFormat><AKey><No>1</No><GlobalNo>11</GlobalNo><Keycode>0000000000001</Keycode><KeyText>Person 1</KeyText><Pincode>1001</Pincode>", IK2)
                 Assert.Equal(3, (IK2.Length - IK2.Replace("<AKey>", "").Length) \ 6)
+                Assert.Equal("Meier & Co <3>", Xml.Linq.XElement.Parse(IK2).Elements("AKey").Last().Element("KeyText").Value)
                 L.ExportAlsIK3ISToolStripMenuItem.PerformClick()
                 Assert.Contains("<ISKeycode>00000000000000002</ISKeycode>", Clipboard.GetText())
                 Assert.StartsWith("<Keys><ISFormat>True</ISFormat>", Clipboard.GetText())
+                Assert.Equal("Meier & Co <3>", Xml.Linq.XElement.Parse(Clipboard.GetText()).Elements("AKey").Last().Element("KeyText").Value)
             End Sub)
         Dim Panel = File.ReadAllLines(Exportieren(Run(Function() Forms.Liste.NachPanelConfigExportierenMenuItem), "panel.txt"))
-        Assert.Equal({"11|Person 1|00000000000000001|1001", "12|Person 2|00000000000000002|1002", "13|Person 3|00000000000000003|1003"}, Panel)
+        Assert.Equal({"11|Person 1|00000000000000001|1001", "12|Person 2|00000000000000002|1002", "13|Meier & Co <3>|00000000000000003|1003"}, Panel)
     End Sub
 
     <Fact>
