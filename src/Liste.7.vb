@@ -576,8 +576,6 @@ Partial Public Class Liste
             DGVZeilenIndex = DruckZeile + DGVZeilenIndex
         End If
 
-        Exit Sub
-
         grafikobjekt.Dispose()
         Exit Sub
 
