@@ -41,7 +41,7 @@ Partial Class CodeRechner
         Me.ButtonRechnen = New System.Windows.Forms.Button()
         Me.TextBoxEingabe = New System.Windows.Forms.TextBox()
         Me.LabelEingabe = New System.Windows.Forms.Label()
-        Me.LabeCode = New System.Windows.Forms.Label()
+        Me.LabelCode = New System.Windows.Forms.Label()
         Me.MenüDatei = New System.Windows.Forms.ToolStripMenuItem()
         Me.ProgrammBeenden = New System.Windows.Forms.ToolStripMenuItem()
         Me.LabelLeser = New System.Windows.Forms.Label()
@@ -49,7 +49,7 @@ Partial Class CodeRechner
         Me.MenüHilfe = New System.Windows.Forms.ToolStripMenuItem()
         Me.HilfeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LizenzToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.LinzenzierungMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LizenzierungMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FaEvvitixToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SeriennummerAnfordernToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FaEvvitixToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -102,7 +102,7 @@ Partial Class CodeRechner
         Me.LabelKurzeVariante = New System.Windows.Forms.Label()
         Me.TextBoxSV_SI = New System.Windows.Forms.TextBox()
         Me.TextBoxDummi = New System.Windows.Forms.TextBox()
-        Me.ClipbordText = New System.Windows.Forms.Label()
+        Me.ClipboardText = New System.Windows.Forms.Label()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
@@ -581,20 +581,20 @@ Partial Class CodeRechner
         Me.LabelEingabe.TabIndex = 0
         Me.LabelEingabe.Text = "Eingabe:"
         '
-        'LabeCode
+        'LabelCode
         '
-        Me.LabeCode.AutoSize = True
-        Me.LabeCode.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LabeCode.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.LabeCode.Font = New System.Drawing.Font("Segoe UI", 9.0!)
-        Me.LabeCode.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.LabeCode.Location = New System.Drawing.Point(12, 91)
-        Me.LabeCode.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.LabeCode.Name = "LabeCode"
-        Me.LabeCode.Size = New System.Drawing.Size(123, 17)
-        Me.LabeCode.TabIndex = 0
-        Me.LabeCode.Text = "Codetyp / Eingabe in:"
-        Me.LabeCode.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.LabelCode.AutoSize = True
+        Me.LabelCode.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.LabelCode.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.LabelCode.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.LabelCode.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.LabelCode.Location = New System.Drawing.Point(12, 91)
+        Me.LabelCode.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LabelCode.Name = "LabelCode"
+        Me.LabelCode.Size = New System.Drawing.Size(123, 17)
+        Me.LabelCode.TabIndex = 0
+        Me.LabelCode.Text = "Codetyp / Eingabe in:"
+        Me.LabelCode.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'MenüDatei
         '
@@ -661,16 +661,16 @@ Partial Class CodeRechner
         '
         'LizenzToolStripMenuItem
         '
-        Me.LizenzToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LinzenzierungMenuItem, Me.FaEvvitixToolStripMenuItem, Me.LizenzdateiLöschen})
+        Me.LizenzToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LizenzierungMenuItem, Me.FaEvvitixToolStripMenuItem, Me.LizenzdateiLöschen})
         Me.LizenzToolStripMenuItem.Name = "LizenzToolStripMenuItem"
         Me.LizenzToolStripMenuItem.Size = New System.Drawing.Size(243, 22)
         Me.LizenzToolStripMenuItem.Text = "Lizenz zur Funktionserweiterung"
         '
-        'LinzenzierungMenuItem
+        'LizenzierungMenuItem
         '
-        Me.LinzenzierungMenuItem.Name = "LinzenzierungMenuItem"
-        Me.LinzenzierungMenuItem.Size = New System.Drawing.Size(261, 22)
-        Me.LinzenzierungMenuItem.Text = "Lizenzdaten eingeben"
+        Me.LizenzierungMenuItem.Name = "LizenzierungMenuItem"
+        Me.LizenzierungMenuItem.Size = New System.Drawing.Size(261, 22)
+        Me.LizenzierungMenuItem.Text = "Lizenzdaten eingeben"
         '
         'FaEvvitixToolStripMenuItem
         '
@@ -1291,20 +1291,20 @@ Partial Class CodeRechner
         Me.TextBoxDummi.TabIndex = 198
         Me.ToolTip1.SetToolTip(Me.TextBoxDummi, "Doppelklick zum Einfügen aus Zwischenablage")
         '
-        'ClipbordText
+        'ClipboardText
         '
-        Me.ClipbordText.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ClipbordText.AutoSize = True
-        Me.ClipbordText.BackColor = System.Drawing.SystemColors.Control
-        Me.ClipbordText.Font = New System.Drawing.Font("Segoe UI", 9.0!)
-        Me.ClipbordText.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.ClipbordText.Location = New System.Drawing.Point(1021, 6)
-        Me.ClipbordText.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.ClipbordText.Name = "ClipbordText"
-        Me.ClipbordText.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.ClipbordText.Size = New System.Drawing.Size(0, 15)
-        Me.ClipbordText.TabIndex = 191
-        Me.ClipbordText.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.ClipboardText.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ClipboardText.AutoSize = True
+        Me.ClipboardText.BackColor = System.Drawing.SystemColors.Control
+        Me.ClipboardText.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.ClipboardText.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.ClipboardText.Location = New System.Drawing.Point(1021, 6)
+        Me.ClipboardText.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.ClipboardText.Name = "ClipboardText"
+        Me.ClipboardText.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.ClipboardText.Size = New System.Drawing.Size(0, 15)
+        Me.ClipboardText.TabIndex = 191
+        Me.ClipboardText.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label13
         '
@@ -1999,9 +1999,9 @@ Partial Class CodeRechner
         Me.Controls.Add(Me.TextBoxPin)
         Me.Controls.Add(Me.LabelNr)
         Me.Controls.Add(Me.LabelName)
-        Me.Controls.Add(Me.LabeCode)
+        Me.Controls.Add(Me.LabelCode)
         Me.Controls.Add(Me.ButtonLöschenPin)
-        Me.Controls.Add(Me.ClipbordText)
+        Me.Controls.Add(Me.ClipboardText)
         Me.Controls.Add(Me.ButtonZeileLöschen)
         Me.Controls.Add(Me.ButtonLöschenNr)
         Me.Controls.Add(Me.ButtonLöschenName)

@@ -16,8 +16,8 @@ Partial Class CodeRechner
     Friend WithEvents CBW26 As System.Windows.Forms.CheckBox
     Friend WithEvents CBW32 As System.Windows.Forms.CheckBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents ClipbordText As System.Windows.Forms.Label
-    Friend WithEvents LinzenzierungMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClipboardText As System.Windows.Forms.Label
+    Friend WithEvents LizenzierungMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NorroMexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SeriennummerAnfordernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NorroMexToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem

@@ -236,7 +236,7 @@ Partial Public Class CodeRechner
         End If
 
         '-------Einstellungen laden---------------
-        Eistellungen_laden()
+        Einstellungen_laden()
 
         '------Lizenzzuordnung----------
         liz = My.Settings.Lizenztyp
@@ -362,7 +362,7 @@ Partial Public Class CodeRechner
             My.Settings.Autofocus = 0
             My.Settings.Save()
 
-            Eistellungen_speichern()
+            Einstellungen_speichern()
             '-----------Menüzugriff der klassischen Standardversion------------
 
             Einstellungen.Enabled = False

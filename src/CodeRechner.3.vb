@@ -302,7 +302,7 @@ Partial Public Class CodeRechner
         ' close.
         Settings.Close()              'Einstellungen übernehmen und anwenden
         My.Settings.Save()            'Einstellungen Speichern
-        Eistellungen_speichern()      'Einstellungen Speichern
+        Einstellungen_speichern()      'Einstellungen Speichern
         ' The tray menu and timer1Mode stay off while the prompt is open. Both are switched back
         ' on when the close is cancelled.
         NotifyIconMenuStrip.Enabled = False

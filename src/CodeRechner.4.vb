@@ -142,7 +142,7 @@ Partial Public Class CodeRechner
         CodeAusgabe.Font = New System.Drawing.Font(CodeAusgabe.Font, System.Drawing.FontStyle.Underline)
     End Sub
 
-    Private Sub Label10_16eMouseover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelKurzeVariante.MouseMove
+    Private Sub Label10_16Mouseover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelKurzeVariante.MouseMove
         LabelKurzeVariante.Font = New System.Drawing.Font(LabelKurzeVariante.Font, System.Drawing.FontStyle.Bold)
     End Sub
     Private Sub Label10_16Mouseleave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelKurzeVariante.MouseLeave
@@ -770,7 +770,7 @@ cndt:   'Abarbeitung Abbrechen
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 300:
     End Sub
-    Public Sub HompageToolStripMenuItem_Click() Handles HomepageToolStripMenuItem.Click
+    Public Sub HomepageToolStripMenuItem_Click() Handles HomepageToolStripMenuItem.Click
         Process.Start("http://www.valritix.npage.de")
     End Sub
     Public Sub DownloadseiteToolStripMenuItem_Click() Handles DownloadseiteToolStripMenuItem.Click

@@ -281,7 +281,7 @@ B899:
 
         ' Settings are persisted before the controls and columns are updated.
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
 
         ' These checkboxes are hidden, but their states still match the settings above: Lfd, Nr
         ' and Name are on and Pin is off.
@@ -410,7 +410,7 @@ B899:
 
         ' The setting is persisted on every toggle, so a crash does not lose the column choice.
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -431,7 +431,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -452,7 +452,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -473,7 +473,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -493,7 +493,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -523,7 +523,7 @@ B899:
 
         My.Settings.Save()
         Liste.SpaltenBreitenErmitteln()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
 
     End Sub
 
@@ -557,7 +557,7 @@ B899:
 
         My.Settings.Save()
         Liste.SpaltenBreitenErmitteln()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
 
     End Sub
 
@@ -588,7 +588,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -617,7 +617,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -646,7 +646,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -675,7 +675,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -696,7 +696,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -717,7 +717,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub
@@ -738,7 +738,7 @@ B899:
         TextBoxEingabe.BackColor = System.Drawing.SystemColors.ButtonHighlight
 
         My.Settings.Save()
-        Eistellungen_speichern()
+        Einstellungen_speichern()
         Liste.SpaltenBreitenErmitteln()
 
     End Sub

@@ -47,7 +47,7 @@ Partial Public Class CodeRechner
         ' Column widths are recomputed last, after the column's visibility is final, so the new
         ' set of columns is what gets measured.
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -68,7 +68,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -89,7 +89,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -109,7 +109,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -129,7 +129,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -176,7 +176,7 @@ Partial Public Class CodeRechner
 
         ' Adding or removing dashes changes the text between 10 and 14 characters, so the widths
         ' are recomputed after the reformat.
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -201,7 +201,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -223,7 +223,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -245,7 +245,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -267,7 +267,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -288,7 +288,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -309,7 +309,7 @@ Partial Public Class CodeRechner
         TextBoxEingabe.BackColor = SystemColors.ButtonHighlight
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
         Call Liste.SpaltenBreitenErmitteln()
     End Sub
 
@@ -668,7 +668,7 @@ Partial Public Class CodeRechner
         If NotifyIconMenuStrip.Visible = True Then Timer2.Enabled = True
     End Sub
 
-    Private Sub NotifyIconMenuStripnMouseleave() Handles NotifyIconMenuStrip.MouseLeave
+    Private Sub NotifyIconMenuStripMouseleave() Handles NotifyIconMenuStrip.MouseLeave
         If NotifyIconMenuStrip.Visible = True Then Timer2.Enabled = True
 
     End Sub
@@ -722,7 +722,7 @@ Partial Public Class CodeRechner
         Call MenüInfo_Click()
     End Sub
     Private Sub NotifyIconMenuHomepageMI(sender As Object, e As EventArgs) Handles HomepageMI.Click
-        Call HompageToolStripMenuItem_Click()
+        Call HomepageToolStripMenuItem_Click()
     End Sub
     Private Sub NotifyIconMenuDownloadsMI(sender As Object, e As EventArgs) Handles DownloadseiteMI.Click
         Call DownloadseiteToolStripMenuItem_Click()
@@ -734,7 +734,7 @@ Partial Public Class CodeRechner
         My.Settings.NotifyIconShow = 0
 
         Call My.Settings.Save()
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
     End Sub
     Private Sub NotifyIconMenuBeendenMI(sender As Object, e As EventArgs) Handles BeendenMI.Click
         Call MenüBeenden_Click()
@@ -758,7 +758,7 @@ Partial Public Class CodeRechner
         ' Without this exit, a readable file would fall through into the rewrite at 3000.
         Exit Sub
 3000:
-        Call Eistellungen_speichern()
+        Call Einstellungen_speichern()
 4000:
     End Sub
 #End Region

@@ -2,7 +2,7 @@ Partial Public Class CodeRechner
     Inherits Form
 
 
-    Public Sub Eistellungen_laden()
+    Public Sub Einstellungen_laden()
         ' Any line below that fails, such as a missing file, a missing line or text that CInt
         ' cannot convert, jumps to L46 instead of ending the method.
         On Error GoTo L46
@@ -649,11 +649,11 @@ L46:
         End If
 
 ' Reached after the last line is read, or when the handler flags no value. The settings are saved
-' before Eistellungen_speichern runs.
+' before Einstellungen_speichern runs.
 L47:
 7000:
         My.Settings.Save()
 
-        Eistellungen_speichern()
+        Einstellungen_speichern()
     End Sub
 End Class

@@ -8,7 +8,7 @@ Imports System.Management
 Partial Public Class CodeRechner
     Inherits System.Windows.Forms.Form
 
-    Sub Eistellungen_speichern()
+    Sub Einstellungen_speichern()
         On Error GoTo 1000
         Dim DateiWriter3 As New System.IO.StreamWriter(sPath & FN2)
         If My.Settings.NumUpDown < 1 Then My.Settings.NumUpDown = 1
@@ -274,7 +274,7 @@ Partial Public Class CodeRechner
 
 10000:
     End Sub
-    Private Sub LizenzEingeben_Click() Handles LinzenzierungMenuItem.Click
+    Private Sub LizenzEingeben_Click() Handles LizenzierungMenuItem.Click
         Me.Enabled = False
         Liste.Enabled = False
         Lizenzeingabe.Show()

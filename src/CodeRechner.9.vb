@@ -169,7 +169,7 @@ Partial Public Class CodeRechner
     '_________________________________________________________________________
 
 
-    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub CodeRechner_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F1 Then HilfeToolStripMenuItem_Click()
     End Sub
 

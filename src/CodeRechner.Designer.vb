@@ -35,7 +35,7 @@ Partial Class CodeRechner
     Friend WithEvents ButtonRechnen As System.Windows.Forms.Button
     Friend WithEvents TextBoxEingabe As System.Windows.Forms.TextBox
     Friend WithEvents LabelEingabe As System.Windows.Forms.Label
-    Friend WithEvents LabeCode As System.Windows.Forms.Label
+    Friend WithEvents LabelCode As System.Windows.Forms.Label
     Friend WithEvents MenüDatei As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LabelLeser As System.Windows.Forms.Label
     Friend WithEvents MenüHilfe As System.Windows.Forms.ToolStripMenuItem

@@ -380,7 +380,7 @@ Partial Public Class Settings
         ' The settings are persisted here, before the optional default-format step, so they are
         ' stored whether or not Übernahme is checked.
         My.Settings.Save()
-        CodeRechner.Eistellungen_speichern()
+        CodeRechner.Einstellungen_speichern()
 
         ' When Übernahme is checked, the code list is replaced with the single default format for
         ' the reader type currently selected. If the selected reader is none of LUNI, LMC or LMD,

@@ -91,10 +91,10 @@ Weiter:
         ' Any error while loading jumps to saving, so the dialog still fills from whatever
         ' My.Settings holds. An error raised by the save itself is not handled here.
         On Error GoTo 5000
-        CodeRechner.Eistellungen_laden()
+        CodeRechner.Einstellungen_laden()
         GoTo 6000
 5000:
-        CodeRechner.Eistellungen_speichern()
+        CodeRechner.Einstellungen_speichern()
 6000:
         Oberfläche_konfigurieren()
     End Sub
@@ -268,7 +268,7 @@ Weiter:
     ''' <summary>
     ''' F1 opens the same help file as clicking the Hilfe label.
     ''' </summary>
-    Private Sub Form3_KeyDown(ByVal sender As Object,
+    Private Sub Settings_KeyDown(ByVal sender As Object,
                               ByVal e As System.Windows.Forms.KeyEventArgs) _
                               Handles Me.KeyDown
         If e.KeyCode = Keys.F1 Then HilfeToolStripMenuItem_Click()
@@ -346,7 +346,7 @@ Weiter:
     ''' Reloads the saved values and shows them again, discarding any edits made in the dialog.
     ''' </summary>
     Private Sub Rückgängig_und_neu_laden() Handles Rückgängig.Click
-        CodeRechner.Eistellungen_laden()
+        CodeRechner.Einstellungen_laden()
         Oberfläche_konfigurieren()
         Übernahme.CheckState = CheckState.Checked
     End Sub

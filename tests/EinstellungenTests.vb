@@ -20,7 +20,7 @@ Public Class EinstellungenTests
     End Sub
 
     <Fact>
-    Public Sub OK_speichert_die_Einstellungen_und_Eistellungen_laden_liest_sie_zurück()
+    Public Sub OK_speichert_die_Einstellungen_und_Einstellungen_laden_liest_sie_zurück()
         Speichern(Function(S) S.RadioButton7, True)
         Run(Sub()
                 Dim CR = Forms.CodeRechner
@@ -29,7 +29,7 @@ Public Class EinstellungenTests
                 Assert.Equal("8", File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Code-Rechner.ini"))(26))
                 Einstellungen.StandardEM = 0
                 Einstellungen.ZXUA = 0
-                CR.Eistellungen_laden()
+                CR.Einstellungen_laden()
                 Assert.Equal(8D, Einstellungen.StandardEM)
                 Assert.Equal(1, Einstellungen.ZXUA)
             End Sub)
@@ -44,9 +44,9 @@ Public Class EinstellungenTests
     End Sub
 
     <Fact>
-    Public Sub Eistellungen_laden_setzt_für_unlesbare_oder_fehlende_Zeilen_den_Standard_und_liest_weiter()
+    Public Sub Einstellungen_laden_setzt_für_unlesbare_oder_fehlende_Zeilen_den_Standard_und_liest_weiter()
         Dim Datei As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Code-Rechner.ini")
-        Run(Sub() Forms.CodeRechner.Eistellungen_speichern())
+        Run(Sub() Forms.CodeRechner.Einstellungen_speichern())
         Dim Vorher As String() = File.ReadAllLines(Datei)
         Try
             Dim Zeilen As String() = CType(Vorher.Clone(), String())
@@ -54,7 +54,7 @@ Public Class EinstellungenTests
             File.WriteAllLines(Datei, Zeilen)
             Run(Sub()
                     Einstellungen.NumUpDown = 5 : Einstellungen.IK3 = 0 : Einstellungen.ZXUA = 1 : Einstellungen.HTS = 0
-                    Forms.CodeRechner.Eistellungen_laden()
+                    Forms.CodeRechner.Einstellungen_laden()
                 End Sub)
             Assert.Equal(20D, Einstellungen.NumUpDown)
             Assert.Equal(1, Einstellungen.IK3)
@@ -64,18 +64,18 @@ Public Class EinstellungenTests
             File.WriteAllLines(Datei, Vorher.Take(40))
             Run(Sub()
                     Einstellungen.SV_SI = 1
-                    Forms.CodeRechner.Eistellungen_laden()
+                    Forms.CodeRechner.Einstellungen_laden()
                 End Sub)
             Assert.Equal(0, Einstellungen.SV_SI)
             Assert.Equal(46, File.ReadAllLines(Datei).Length)
             ' No readable file at all (a folder in its place): loading keeps the settings.
             File.Delete(Datei) : Directory.CreateDirectory(Datei)
-            Run(Sub() Forms.CodeRechner.Eistellungen_laden())
+            Run(Sub() Forms.CodeRechner.Einstellungen_laden())
             Assert.Equal(0, Einstellungen.SV_SI)
         Finally
             If Directory.Exists(Datei) Then Directory.Delete(Datei)
             File.WriteAllLines(Datei, Vorher)
-            Run(Sub() Forms.CodeRechner.Eistellungen_laden())
+            Run(Sub() Forms.CodeRechner.Einstellungen_laden())
         End Try
     End Sub
 
@@ -85,7 +85,7 @@ Public Class EinstellungenTests
         Dim Zeile As String = "AB128CDEF0123456789ABCDEF0123456789012345"
         Try
             Run(Sub()
-                    Forms.CodeRechner.LinzenzierungMenuItem.PerformClick()
+                    Forms.CodeRechner.LizenzierungMenuItem.PerformClick()
                     Dim L = Forms.Lizenzeingabe
                     L.TextBoxLizenz.Text = Zeile.Substring(0, 40)
                     L.OK.PerformClick()
