@@ -115,8 +115,6 @@ Partial Public Class CodeRechner
     ''' </summary>
     Public DubZelle_Nr As String = Spalte1
     Public DubZelle_Pin As String = Spalte3
-    Public DubZelle_IK2 As String = Spalte8
-    Public DUBZelle_MifareDF As String = Spalte23
 
     Public DubCollZelle_hex10 As String = Spalte4
     Public DubCollZelle_IK2 As String = Spalte8
@@ -164,10 +162,6 @@ Partial Public Class CodeRechner
     Public Ueberschrift25 As String = "LSB M.D./Salto ROM"
 
 
-    ''' <summary>
-    ''' Must equal the number of SpalteN and UeberschriftN pairs, 0 through 25.
-    ''' </summary>
-    Public ListeSpalteCount As Integer = 26 'Spaltensumme
 
     Public offTXT As String = "aus"  'Textausgabe Off = Anzeige = aus
     Public onTXT As String = "ein"   'Textausgabe On = eingeschaltet = ein

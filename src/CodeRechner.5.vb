@@ -286,16 +286,16 @@ B899:
         ' These checkboxes are hidden, but their states still match the settings above: Lfd, Nr
         ' and Name are on and Pin is off.
         LabelLfdNr.Visible = False
-        CBLfdNr.CheckState = vbChecked
+        CBLfdNr.CheckState = CheckState.Checked
         CBLfdNr.Visible = False
 
-        CBNrX.CheckState = vbChecked
+        CBNrX.CheckState = CheckState.Checked
         CBNrX.Visible = False
 
-        CBNameX.CheckState = vbChecked
+        CBNameX.CheckState = CheckState.Checked
         CBNameX.Visible = False
 
-        CBPinX.CheckState = vbUnchecked
+        CBPinX.CheckState = CheckState.Unchecked
         CBPinX.Visible = False
 
         ' The Pin button is shown in its off state, matching PinX = 0.
@@ -312,36 +312,36 @@ B899:
         TextBoxPin.Enabled = True
         NumericUpDownGen.Enabled = False
         CB_Pin_Gen.Visible = False
-        CBGerade.CheckState = vbUnchecked
+        CBGerade.CheckState = CheckState.Unchecked
         CBGerade.Visible = False
         LabelGerade.Visible = False
         NumericUpDownGen.Value = 6
 
         ' Setting CheckState in code does not raise the Click handlers, so each default below must
         ' also be written to My.Settings and to the Liste column visibility by hand.
-        CBH10.CheckState = vbUnchecked
-        CBIK2n.CheckState = vbChecked
-        CBIK3n.CheckState = vbUnchecked
-        CBZKn.CheckState = vbUnchecked
-        CBZXUA.CheckState = vbUnchecked
-        CBH8.CheckState = vbUnchecked
-        CBHTS.CheckState = vbUnchecked
-        CBDorma.CheckState = vbUnchecked
-        CBW34.CheckState = vbUnchecked
-        CBW32.CheckState = vbUnchecked
-        CBW26.CheckState = vbUnchecked
-        CBTM.CheckState = vbUnchecked
+        CBH10.CheckState = CheckState.Unchecked
+        CBIK2n.CheckState = CheckState.Checked
+        CBIK3n.CheckState = CheckState.Unchecked
+        CBZKn.CheckState = CheckState.Unchecked
+        CBZXUA.CheckState = CheckState.Unchecked
+        CBH8.CheckState = CheckState.Unchecked
+        CBHTS.CheckState = CheckState.Unchecked
+        CBDorma.CheckState = CheckState.Unchecked
+        CBW34.CheckState = CheckState.Unchecked
+        CBW32.CheckState = CheckState.Unchecked
+        CBW26.CheckState = CheckState.Unchecked
+        CBTM.CheckState = CheckState.Unchecked
 
-        CBSV_SI.CheckState = vbUnchecked
-        CBSV_Minus.CheckState = vbUnchecked
+        CBSV_SI.CheckState = CheckState.Unchecked
+        CBSV_Minus.CheckState = CheckState.Unchecked
 
-        CBMSB.CheckState = vbUnchecked
-        CBLSB.CheckState = vbUnchecked
-        CBISMC.CheckState = vbUnchecked
+        CBMSB.CheckState = CheckState.Unchecked
+        CBLSB.CheckState = CheckState.Unchecked
+        CBISMC.CheckState = CheckState.Unchecked
 
-        CBMSBMD.CheckState = vbUnchecked
-        CBLSBMD.CheckState = vbUnchecked
-        CBISMD.CheckState = vbUnchecked
+        CBMSBMD.CheckState = CheckState.Unchecked
+        CBLSBMD.CheckState = CheckState.Unchecked
+        CBISMD.CheckState = CheckState.Unchecked
 
         ' The variant checkboxes are hidden. Their settings (IK2_10, IK3_10 and ZK_16) are 0
         ' above.
@@ -397,7 +397,7 @@ B899:
         ' including the indeterminate value 2, shows the column.
         My.Settings.Lfd = CBLfdNr.CheckState
 
-        If My.Settings.Lfd = vbUnchecked Then
+        If My.Settings.Lfd = CheckState.Unchecked Then
             Liste.Lfd.Visible = False
         Else
             Liste.Lfd.Visible = True
@@ -419,7 +419,7 @@ B899:
 
         My.Settings.Nr = CBNrX.CheckState
 
-        If My.Settings.Nr = vbUnchecked Then
+        If My.Settings.Nr = CheckState.Unchecked Then
             Liste.Nr.Visible = False
         Else
             Liste.Nr.Visible = True
@@ -440,7 +440,7 @@ B899:
 
         My.Settings.Name = CBNameX.CheckState
 
-        If My.Settings.Name = vbUnchecked Then
+        If My.Settings.Name = CheckState.Unchecked Then
             Liste.Name_.Visible = False
         Else
             Liste.Name_.Visible = True
@@ -461,7 +461,7 @@ B899:
 
         My.Settings.PinX = CBPinX.CheckState
 
-        If My.Settings.PinX = vbUnchecked Then
+        If My.Settings.PinX = CheckState.Unchecked Then
             Liste.Pin.Visible = False
         Else
             Liste.Pin.Visible = True
@@ -481,7 +481,7 @@ B899:
     Sub CBH10__Click() Handles CBH10.Click
 
         My.Settings.Hex10 = CBH10.CheckState
-        If My.Settings.Hex10 = vbUnchecked Then
+        If My.Settings.Hex10 = CheckState.Unchecked Then
             Liste.Hex10.Visible = False
         Else
             Liste.Hex10.Visible = True
@@ -501,12 +501,12 @@ B899:
 
         My.Settings.IK2 = CBIK2n.CheckState
 
-        If CBIK2n.CheckState = vbUnchecked Then
+        If CBIK2n.CheckState = CheckState.Unchecked Then
 
             Liste.IK2.Visible = False
             ' Turning off the base format also turns off its IK2_10 variant, its column and its
             ' text box. The variant cannot be shown without the base.
-            CBIK2x.CheckState = vbUnchecked
+            CBIK2x.CheckState = CheckState.Unchecked
             My.Settings.IK2_10 = CBIK2x.CheckState
             Liste.IK2_10.Visible = False
             TextBoxIK2n.Visible = True
@@ -531,7 +531,7 @@ B899:
 
         My.Settings.IK2_10 = CBIK2x.CheckState
 
-        If CBIK2x.CheckState = vbUnchecked Then
+        If CBIK2x.CheckState = CheckState.Unchecked Then
 
             Liste.IK2_10.Visible = False
             TextBoxIK2n.Visible = True
@@ -542,7 +542,7 @@ B899:
             Liste.IK2_10.Visible = True
             ' This does not run CBIK2n's Click handler, so the IK2 setting and column are set
             ' directly here. The rule is that IK2_10 is never on while IK2 is off.
-            CBIK2n.CheckState = vbChecked
+            CBIK2n.CheckState = CheckState.Checked
             My.Settings.IK2 = 1
             Liste.IK2.Visible = True
             TextBoxIK2n.Visible = False
@@ -565,14 +565,14 @@ B899:
 
         My.Settings.IK3 = CBIK3n.CheckState
 
-        If (My.Settings.IK3 = vbUnchecked) Then
+        If (My.Settings.IK3 = CheckState.Unchecked) Then
 
             Liste.IK3.Visible = False
             Liste.IK3_10.Visible = False
 
             ' Unchecking the base also clears IK3_10, so the variant never stays on without its
             ' base.
-            CBIK3x.CheckState = vbUnchecked
+            CBIK3x.CheckState = CheckState.Unchecked
             My.Settings.IK3_10 = CBIK3x.CheckState
 
             TextBoxIK3n.Visible = True
@@ -596,7 +596,7 @@ B899:
     Sub CBIK3x__Click() Handles CBIK3x.Click
         My.Settings.IK3_10 = CBIK3x.CheckState
 
-        If My.Settings.IK3_10 = vbUnchecked Then
+        If My.Settings.IK3_10 = CheckState.Unchecked Then
             Liste.IK3_10.Visible = False
             TextBoxIK3n.Visible = True
             TextBoxIK3x.Visible = False
@@ -604,7 +604,7 @@ B899:
             Liste.IK3_10.Visible = True
             ' Switching on the IK3_10 variant forces the base IK3 format on too. The base handler
             ' is not raised by this assignment.
-            CBIK3n.CheckState = vbChecked
+            CBIK3n.CheckState = CheckState.Checked
             My.Settings.IK3 = CBIK3n.CheckState
             Liste.IK3.Visible = True
             TextBoxIK3n.Visible = False
@@ -625,13 +625,13 @@ B899:
     Sub CBZKn__Click() Handles CBZKn.Click
         My.Settings.ZK = CBZKn.CheckState
 
-        If My.Settings.ZK = vbUnchecked Then
+        If My.Settings.ZK = CheckState.Unchecked Then
             Liste.ZK.Visible = False
             Liste.ZK_16.Visible = False
 
             ' Unchecking ZK also clears ZK_16 and its column, keeping ZK_16 on only while ZK is
             ' on.
-            CBZKx.CheckState = vbUnchecked
+            CBZKx.CheckState = CheckState.Unchecked
             My.Settings.ZK_16 = CBZKx.CheckState
 
             TextBoxZKn.Visible = True
@@ -654,7 +654,7 @@ B899:
     Sub CBZKx__Click() Handles CBZKx.Click
         My.Settings.ZK_16 = CBZKx.CheckState
 
-        If My.Settings.ZK_16 = vbUnchecked Then
+        If My.Settings.ZK_16 = CheckState.Unchecked Then
             Liste.ZK_16.Visible = False
             TextBoxZKn.Visible = True
             TextBoxZKx.Visible = False
@@ -662,7 +662,7 @@ B899:
             Liste.ZK_16.Visible = True
             ' ZK_16 implies ZK. The base checkbox, setting and column are all set here because the
             ' Click handler does not fire.
-            CBZKn.CheckState = vbChecked
+            CBZKn.CheckState = CheckState.Checked
             My.Settings.ZK = CBZKn.CheckState
             Liste.ZK.Visible = True
             TextBoxZKn.Visible = False
@@ -684,7 +684,7 @@ B899:
 
         My.Settings.ZXUA = CBZXUA.CheckState
 
-        If My.Settings.ZXUA = vbUnchecked Then
+        If My.Settings.ZXUA = CheckState.Unchecked Then
             Liste.ZXUA.Visible = False
         Else
             Liste.ZXUA.Visible = True
@@ -705,7 +705,7 @@ B899:
 
         My.Settings.Hex8 = CBH8.CheckState
 
-        If My.Settings.Hex8 = vbUnchecked Then
+        If My.Settings.Hex8 = CheckState.Unchecked Then
             Liste.Hex8.Visible = False
         Else
             Liste.Hex8.Visible = True
@@ -726,7 +726,7 @@ B899:
 
         My.Settings.HTS = CBHTS.CheckState
 
-        If My.Settings.HTS = vbUnchecked Then
+        If My.Settings.HTS = CheckState.Unchecked Then
             Liste.HTS.Visible = False
         Else
             Liste.HTS.Visible = True

@@ -54,30 +54,6 @@ Partial Public Class CodeRechner
     Private ver24 As Decimal
 
 
-    Public AutoFocus As Decimal
-
-    ' VB6-Konstanten für CheckState
-    Private Const vbChecked As Integer = 1
-    Private Const vbUnchecked As Integer = 0
-
-
-    Private DubVergleicher As String
-
-    Private DubZelle As String
-
-    Public DubCollZelle As String
-
-    Private zfz As Integer
-
-
-    ''' <summary>
-    ''' Long holds 64-bit values. An Integer counter would throw OverflowException past
-    ''' 2,147,483,647 when overflow checks are on.
-    ''' </summary>
-    Private GeradeZähler As Long
-    Private GesamtZähler As Long
-
-
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents UpdateMI As System.Windows.Forms.ToolStripMenuItem

@@ -69,9 +69,9 @@ Partial Public Class Settings
             My.Settings.Dublettenalarm = 2
         End If
 
-        My.Settings.DubletteNr = Int(CInt(CB_DublNr.CheckState))
-        My.Settings.DubletteCode = Int(CInt(CB_DublCode.CheckState))
-        My.Settings.DublettePin = Int(CInt(CB_DublPin.CheckState))
+        My.Settings.DubletteNr = CInt(CB_DublNr.CheckState)
+        My.Settings.DubletteCode = CInt(CB_DublCode.CheckState)
+        My.Settings.DublettePin = CInt(CB_DublPin.CheckState)
         My.Settings.Autofocus = CInt(AutoFokusCB.CheckState)
 
         ' The stored number is the position of the format in the list below, not the number in the

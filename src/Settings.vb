@@ -34,8 +34,6 @@ Liste:
         Dim Xu1 As Integer = 0
         Dim Xu2 As Integer = 0
 
-        Dim Xa0 As Integer = Me.Location.X
-        Dim Ya0 As Integer = Me.Location.Y
         ' The "/" gives a Double, and assigning it to Integer rounds half to even. For example,
         ' Liste at X 100 with width 801 and this form 400 wide gives 100 + 400.5 - 200 = 300.5,
         ' which becomes 300.
@@ -70,8 +68,6 @@ Weiter:
         Xu1 = 0
         Xu2 = 0
 
-        Dim X3 As Integer = Me.Location.X
-        Dim Y3 As Integer = Me.Location.Y
         ' Same rounding and clamping as the Liste branch, only measured against CodeRechner.
         X = CodeRechner.Location.X + CodeRechner.Width /
             2 - Me.Width / 2
