@@ -31,7 +31,7 @@ Partial Public Class CodeRechner
                 Meldung = "Die Eingabe """ & TextBoxEingabe.Text & """ ist kein gültiger Code vom Typ """ & ComboBox2Code.Text & """" & vbCr &
                           "(leer, unzulässige Zeichen oder zu lang)."
                 Titel = "Eingabefehler"
-                Typ = 48
+                Typ = vbExclamation
                 Msg_Box()
             End If
             TextBoxEingabe.Focus()
@@ -323,9 +323,9 @@ Partial Public Class CodeRechner
             ' is read after it.
             Meldung = "Zwischenablage löschen und das Programm beenden?"
             MSG_Box()
-            ' Schaltfläche 2 cancels the close. Any other value reaches L3 without setting
+            ' vbCancel cancels the close. Any other value reaches L3 without setting
             ' e.Cancel, so the close goes ahead.
-            If Schaltfläche = 2 Then
+            If Schaltfläche = vbCancel Then
                 e.Cancel = True
                 NotifyIconMenuStrip.Enabled = True
                 timer1Mode = True
@@ -337,7 +337,7 @@ L0:
 1000:
         Meldung = "Zwischenablage löschen, alle Fenster schließen und das Programm beenden?"
         MSG_Box()
-        If Schaltfläche = 2 Then
+        If Schaltfläche = vbCancel Then
             e.Cancel = True
             NotifyIconMenuStrip.Enabled = True
             timer1Mode = True

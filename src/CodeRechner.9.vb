@@ -201,8 +201,7 @@ Partial Public Class CodeRechner
 
 
     Sub Msg_Box()
-        ' 65536 is MsgBoxStyle.MsgBoxSetForeground, which brings the box to the foreground.
-        Schaltfläche = MsgBox(Meldung, Typ + 0 + 65536, Titel)
+        Schaltfläche = MsgBox(Meldung, Typ + vbMsgBoxSetForeground, Titel)
     End Sub
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.

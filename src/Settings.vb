@@ -321,7 +321,7 @@ Weiter:
         CodeRechner.Meldung = "   Hilfedatei nicht gefunden" & vbCr &
             "                     oder" & vbCr & "kein Akrobat Reader installiert."
         CodeRechner.Titel = "Fehler"
-        CodeRechner.Typ = 16
+        CodeRechner.Typ = vbCritical
         CodeRechner.Msg_Box()
 300:
     End Sub
