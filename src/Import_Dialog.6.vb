@@ -345,18 +345,18 @@ ImportWeiter:
     ''' </summary>
     Private Sub CSV_Sub()
 
-        Dim CounterZZZZZ As Long
-        Dim CounterXXXXX As Integer
+        Dim TrennerAnzahl As Long
+        Dim TrennerPosition As Integer
 
         Dim SplitWort As String
 
         On Error GoTo 4000
 
-        Dim IchFileName As String = String.Concat(FileDir, Trenner, FileNameX).ToString
-        Dim MeineFileLinesX As Integer = System.IO.File.ReadLines(IchFileName).Count()
+        Dim DateiPfad As String = String.Concat(FileDir, Trenner, FileNameX).ToString
+        Dim MeineFileLinesX As Integer = System.IO.File.ReadLines(DateiPfad).Count()
         ' The lines are read with the system default encoding. The count from ReadLines above is
         ' used as the loop bound.
-        Dim zeilenX As String() = IO.File.ReadAllLines(IchFileName, System.Text.Encoding.Default)
+        Dim zeilenX As String() = IO.File.ReadAllLines(DateiPfad, System.Text.Encoding.Default)
 
         ' A file whose first line is empty ends the import without a message.
         If MeineFileLinesX = 0 OrElse Len(zeilenX(0)) = 0 Then
@@ -397,11 +397,11 @@ ImportWeiter:
         Dim MeinVergleich1 As Microsoft.VisualBasic.CompareMethod = Microsoft.VisualBasic.CompareMethod.Text
         Dim MeinTextEnde1 As String = SplitWort
         Do
-            CounterXXXXX = InStr(CounterXXXXX + 1, MeinText1, MeinTextEnde1, MeinVergleich1)
-            If CounterXXXXX > 0 Then
-                CounterZZZZZ += 1
+            TrennerPosition = InStr(TrennerPosition + 1, MeinText1, MeinTextEnde1, MeinVergleich1)
+            If TrennerPosition > 0 Then
+                TrennerAnzahl += 1
             End If
-        Loop Until CounterXXXXX = 0
+        Loop Until TrennerPosition = 0
 
         CodeSpalteNumeric = 0
 
@@ -512,9 +512,9 @@ ImportWeiter:
         ' As in CSV_Sub, a runtime error stops the rest of the import and logs one message.
         On Error GoTo 4000
 
-        Dim IchFileName As String = String.Concat(FileDir, Trenner, FileNameX).ToString
-        Dim MeineFileLinesX As Integer = System.IO.File.ReadLines(IchFileName).Count()
-        Dim zeilenX As String() = IO.File.ReadAllLines(IchFileName, System.Text.Encoding.Default)
+        Dim DateiPfad As String = String.Concat(FileDir, Trenner, FileNameX).ToString
+        Dim MeineFileLinesX As Integer = System.IO.File.ReadLines(DateiPfad).Count()
+        Dim zeilenX As String() = IO.File.ReadAllLines(DateiPfad, System.Text.Encoding.Default)
 
         If MeineFileLinesX = 0 OrElse Len(zeilenX(0)) = 0 Then
             GoTo 5000

@@ -68,14 +68,14 @@ Partial Public Class Import_Dialog
         Dim intText() As String
         Dim x As Integer = Line
 
-        For strLineNo = 1 To x
+        For ZeilenNr = 1 To x
             ImportErrorAufgetreten = 0
             ImportWarnungAufgetreten = 0
             ' Fields are split on "|" and the column numbers are 1-based, so
             ' "7|Door|12345678|0000" gives number 7, name Door, code 12345678 and pin 0000. Every
             ' line needs at least three fields, or four when the pin is imported. A shorter line,
             ' a blank one included, raises an error, and the handler at 4000 ends the import.
-            intText = Zeilen_Inhalt(strLineNo - 1).Split(CChar(D))
+            intText = Zeilen_Inhalt(ZeilenNr - 1).Split(CChar(D))
             CodeRechner.TextBoxEingabe.Text = intText(CodeSpalteNumeric - 1)
 
             If NummerCheckBox.CheckState = CheckState.Checked Then
@@ -123,21 +123,21 @@ Partial Public Class Import_Dialog
                 GoTo 1000
             Else
                 AnzahlImport += 1
-                MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportTextWarnFuell & ImportText1_11 & strLineNo & ImportText1_2
+                MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportTextWarnFuell & ImportText1_11 & ZeilenNr & ImportText1_2
                 ImportTextWarnFuell = ""
                 ImportErrorAufgetreten = 0
                 GoTo 2000
             End If
 1000:
             ImportErrorZaehler += 1
-            MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportText2_11 & strLineNo & ImportText2_2
+            MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportText2_11 & ZeilenNr & ImportText2_2
             ImportTextWarnFuell = ""
 2000:
             ' Moving the caret to the end and scrolling keeps the latest message visible after
             ' each record.
             MitteilungenTextBox.SelectionStart = MitteilungenTextBox.Text.Length
             MitteilungenTextBox.ScrollToCaret()
-        Next strLineNo
+        Next ZeilenNr
 
         ' All three code boxes are checked first, and they are narrowed to one only when exactly
         ' one counter is above zero. Mixed or empty counts keep all three boxes and
@@ -180,9 +180,9 @@ Partial Public Class Import_Dialog
         ' Any runtime error, and clipboard text in neither format, ends at 4000 with
         ' ImportRechnenErrorText_1.
         On Error GoTo 4000
-        Dim iC_long, End_If_Text As Long
+        Dim iC_long, TagPosition As Long
         Dim i_pos As Integer
-        Dim K_D_TESTER As Boolean
+        Dim IS_Format As Boolean
         DurchlaufZaehler = 0
         AnzahlImport = 0
         ImportErrorZaehler = 0
@@ -207,7 +207,7 @@ Partial Public Class Import_Dialog
                 CodeRechner.ComboBox1Leser.SelectedItem = CodeRechner.LUNI
                 CodeRechner.ComboBox2Code_DropDown()
                 CodeRechner.ComboBox2Code.SelectedItem = CodeRechner.IK2
-                K_D_TESTER = False
+                IS_Format = False
                 CodeRechner.CBIK2n.CheckState = CheckState.Checked
                 CodeRechner.CBIK2n__Click()
                 MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ZwAErkannt1 & i_FormatText & ZwAErkannt2
@@ -218,7 +218,7 @@ Partial Public Class Import_Dialog
                 CodeRechner.ComboBox1Leser.SelectedItem = CodeRechner.LMD
                 CodeRechner.ComboBox2Code_DropDown()
                 CodeRechner.ComboBox2Code.SelectedItem = CodeRechner.ISMD
-                K_D_TESTER = True
+                IS_Format = True
                 MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ZwAErkannt1 & i_FormatText & ZwAErkannt2
             End If
 
@@ -234,7 +234,7 @@ Partial Public Class Import_Dialog
             CodeRechner.ComboBox1Leser.SelectedItem = CodeRechner.LUNI
             CodeRechner.ComboBox2Code_DropDown()
             CodeRechner.ComboBox2Code.SelectedItem = CodeRechner.IK2
-            K_D_TESTER = False
+            IS_Format = False
             CodeRechner.CBIK2n.CheckState = CheckState.Checked
             CodeRechner.CBIK2n__Click()
             MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ZwAErkannt1 & ZwA_IK2_Angegeben
@@ -244,7 +244,7 @@ Partial Public Class Import_Dialog
             CodeRechner.ComboBox1Leser.SelectedItem = CodeRechner.LUNI
             CodeRechner.ComboBox2Code_DropDown()
             CodeRechner.ComboBox2Code.SelectedItem = CodeRechner.IK3IS
-            K_D_TESTER = True
+            IS_Format = True
             CodeRechner.CBIK3n.CheckState = CheckState.Checked
             CodeRechner.CBIK3n__Click()
             MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ZwAErkannt1 & ZwA_IK3_Angegeben
@@ -254,7 +254,7 @@ Partial Public Class Import_Dialog
             CodeRechner.ComboBox1Leser.SelectedItem = CodeRechner.LMC
             CodeRechner.ComboBox2Code_DropDown()
             CodeRechner.ComboBox2Code.SelectedItem = CodeRechner.ISMC
-            K_D_TESTER = True
+            IS_Format = True
             MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ZwAErkannt1 & ZwA_IS_Mifare_Classic_Angegeben
             CodeRechner.CBISMC.CheckState = CheckState.Checked
             CodeRechner.CBISMC__Click()
@@ -264,7 +264,7 @@ Partial Public Class Import_Dialog
             CodeRechner.ComboBox1Leser.SelectedItem = CodeRechner.LMD
             CodeRechner.ComboBox2Code_DropDown()
             CodeRechner.ComboBox2Code.SelectedItem = CodeRechner.ISMD
-            K_D_TESTER = True
+            IS_Format = True
             MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ZwAErkannt1 & ZwA_IS_Mifare_DesFire_Angegeben
             CodeRechner.CBISMD.CheckState = CheckState.Checked
             CodeRechner.CBISMD__Click()
@@ -274,11 +274,11 @@ Partial Public Class Import_Dialog
         ' field, so the clipboard must not change while the import runs.
         Dim inhalt_text As String = Clipboard.GetText()
         Dim vbText As CompareMethod = CompareMethod.Text
-        Dim fConverted_GlobalNo As String = "GlobalNo>"
-        Dim fConverted_Keycode As String = "Keycode>"
-        Dim fConverted_KeyText As String = "KeyText>"
-        Dim fConverted_Pincode As String = "Pincode>"
-        Dim fConverted_EndIF As String = "</"
+        Dim TagGlobalNo As String = "GlobalNo>"
+        Dim TagKeycode As String = "Keycode>"
+        Dim TagKeyText As String = "KeyText>"
+        Dim TagPincode As String = "Pincode>"
+        Dim TagEnde As String = "</"
 
         Do
             ImportErrorAufgetreten = 0
@@ -288,7 +288,7 @@ Partial Public Class Import_Dialog
             ' hit and only odd hits start a record. For "<GlobalNo>42</GlobalNo>" the first hit is
             ' the opening tag (odd, read) and the second is the closing tag (even, skipped). i_pos
             ' starts at 0, so the first search begins at character 1.
-            i_pos = InStr(i_pos + 1, inhalt_text, fConverted_GlobalNo, vbText)
+            i_pos = InStr(i_pos + 1, inhalt_text, TagGlobalNo, vbText)
             If i_pos > 0 Then
                 iC_long += 1
             End If
@@ -297,34 +297,34 @@ Partial Public Class Import_Dialog
                 ' i_pos + 9 is the first character after "GlobalNo>" (9 characters). With
                 ' "<GlobalNo>42</GlobalNo>" at position 1, i_pos is 2, the value starts at 11, the
                 ' next "</" is at 13, and Mid$ takes 13 - 11 = 2 characters, giving "42".
-                End_If_Text = InStr(i_pos + 9, Clipboard.GetText(), fConverted_EndIF, 0)
+                TagPosition = InStr(i_pos + 9, Clipboard.GetText(), TagEnde, 0)
                 If NummerCheckBox.CheckState = CheckState.Checked Then
-                    CodeRechner.TextBoxNr.Text = Mid$(Clipboard.GetText(), i_pos + 9, End_If_Text - (i_pos + 9))
+                    CodeRechner.TextBoxNr.Text = Mid$(Clipboard.GetText(), i_pos + 9, TagPosition - (i_pos + 9))
                 End If
 
                 ' Each tag search starts where the previous one matched, so within a record the
                 ' fields must come in the order GlobalNo, Keycode, KeyText, Pincode. "Keycode>"
                 ' also matches inside "<ISKeycode>", so both clipboard formats are read here. The
                 ' +8 skips the 8 characters of each tag.
-                End_If_Text = InStr(End_If_Text, Clipboard.GetText(), fConverted_Keycode, CompareMethod.Binary)
-                CodeRechner.TextBoxEingabe.Text = Mid$(Clipboard.GetText(), End_If_Text + 8, InStr(End_If_Text + 8, Clipboard.GetText(), fConverted_EndIF, 0) - (End_If_Text + 8))
+                TagPosition = InStr(TagPosition, Clipboard.GetText(), TagKeycode, CompareMethod.Binary)
+                CodeRechner.TextBoxEingabe.Text = Mid$(Clipboard.GetText(), TagPosition + 8, InStr(TagPosition + 8, Clipboard.GetText(), TagEnde, 0) - (TagPosition + 8))
 
-                End_If_Text = InStr(End_If_Text, Clipboard.GetText(), fConverted_KeyText, CompareMethod.Binary)
+                TagPosition = InStr(TagPosition, Clipboard.GetText(), TagKeyText, CompareMethod.Binary)
                 If NameCheckBox.CheckState = CheckState.Checked Then
                     ' The name is re-decoded: its characters are turned back into ANSI bytes and
                     ' read as UTF-8, which turns text like "Ã¼" back into "ü", and XML escapes
                     ' such as "&amp;" become their characters. Only the name gets this treatment.
-                    CodeRechner.TextBoxName.Text = Net.WebUtility.HtmlDecode(CleanTranslation2(Mid$(Clipboard.GetText(), End_If_Text + 8, InStr(End_If_Text + 8, Clipboard.GetText(), fConverted_EndIF, 0) - (End_If_Text + 8))))
+                    CodeRechner.TextBoxName.Text = Net.WebUtility.HtmlDecode(AnsiAlsUtf8(Mid$(Clipboard.GetText(), TagPosition + 8, InStr(TagPosition + 8, Clipboard.GetText(), TagEnde, 0) - (TagPosition + 8))))
                 End If
 
-                End_If_Text = InStr(End_If_Text, Clipboard.GetText(), fConverted_Pincode, CompareMethod.Binary)
+                TagPosition = InStr(TagPosition, Clipboard.GetText(), TagPincode, CompareMethod.Binary)
                 If PinCheckBox.CheckState = CheckState.Checked Then
-                    CodeRechner.TextBoxPin.Text = Mid$(Clipboard.GetText(), End_If_Text + 8, InStr(End_If_Text + 8, Clipboard.GetText(), fConverted_EndIF, 0) - (End_If_Text + 8))
+                    CodeRechner.TextBoxPin.Text = Mid$(Clipboard.GetText(), TagPosition + 8, InStr(TagPosition + 8, Clipboard.GetText(), TagEnde, 0) - (TagPosition + 8))
                 End If
 
                 ' Length counting only happens in automatic mode when the IS format was detected.
                 ' The IK2 format skips it, and it also skips the box setup after the loop.
-                If Me.CodeCB.SelectedItem = IK2_3_Auto_ZWA And K_D_TESTER = True Then
+                If Me.CodeCB.SelectedItem = IK2_3_Auto_ZWA And IS_Format = True Then
                     Dim eingabe As String
 
                     eingabe = CodeRechner.TextBoxEingabe.Text
@@ -368,7 +368,7 @@ Partial Public Class Import_Dialog
                 MitteilungenTextBox.ScrollToCaret()
             End If
         Loop While i_pos <> 0
-        If Me.CodeCB.SelectedItem = IK2_3_Auto_ZWA And K_D_TESTER = True Then
+        If Me.CodeCB.SelectedItem = IK2_3_Auto_ZWA And IS_Format = True Then
             CodeRechner.CBIK3n.CheckState = CheckState.Checked
             CodeRechner.CBISMC.CheckState = CheckState.Checked
             CodeRechner.CBISMD.CheckState = CheckState.Checked
@@ -400,7 +400,7 @@ Partial Public Class Import_Dialog
         MitteilungenTextBox.Text = MitteilungenTextBox.Text & vbCrLf & ImportRechnenErrorText_1
 5000:
     End Sub
-    Private Function CleanTranslation2(ByVal str_Translation As String) As String
+    Private Function AnsiAlsUtf8(ByVal str_Translation As String) As String
         Dim b() As Byte = _
                 System.Text.Encoding.Default.GetBytes(str_Translation)
         Dim str As String = _
