@@ -163,7 +163,7 @@ Partial Public Class Import_Dialog
             Dim Mitteilung As String = MitteilungenTextBox.Text
             ' The file is overwritten, not appended to, and is written in the system's ANSI code
             ' page.
-            Dim tw As TextWriter = New StreamWriter(fi.DirectoryName + TrennerFlip + fi.Name.ToString, False, System.Text.Encoding.Default)
+            Dim tw As TextWriter = New StreamWriter(fi.DirectoryName + TrennerFlip + fi.Name, False, System.Text.Encoding.Default)
             tw.WriteLine(ProtokollStart + StartTime + " Uhr")
             tw.WriteLine(Mitteilung)
             tw.WriteLine(ProtokollEnde + EndTime + ProtokollUhr)
@@ -285,7 +285,6 @@ Partial Public Class Import_Dialog
 
 #Region "Import Dialog"
     Private Sub Trennzeichen_Laden()
-        Dim Test As String = ""
         TrennzeichenCB.Items.Clear()
         TrennzeichenCB.Items.Add(TZ1Text)
         TrennzeichenCB.Items.Add(TZ2Text)
@@ -542,7 +541,7 @@ Partial Public Class Import_Dialog
 #Region "Tooltip für Dateieinstellung im Import"
     Private Sub DateiTB_TextChanged() Handles DateiTB.TextChanged
         ' The tooltip shows the full path even when the box is too narrow for it.
-        ToolTip1.SetToolTip(DateiTB, DateiTB.Text.ToString)
+        ToolTip1.SetToolTip(DateiTB, DateiTB.Text)
     End Sub
 #End Region
 

@@ -109,8 +109,8 @@ Partial Public Class Import_Dialog
                     ImportStartButton.Enabled = False
 
                     DateiTB.ForeColor = SystemColors.WindowText
-                    DateiTB.Text = FileDir + Trenner + FileNameX + "".ToString
-                    ToolTip1.SetToolTip(DateiTB, FileDir + Trenner + FileNameX + "".ToString)
+                    DateiTB.Text = FileDir + Trenner + FileNameX
+                    ToolTip1.SetToolTip(DateiTB, FileDir + Trenner + FileNameX)
 
                     MitteilungenTextBox.Text = DialogText1 + vbCrLf + vbCrLf +
                     DialogText2 + vbCrLf
@@ -182,8 +182,8 @@ Partial Public Class Import_Dialog
                     ImportStartButton.Enabled = False
 
                     DateiTB.ForeColor = SystemColors.WindowText
-                    DateiTB.Text = FileDir + Trenner + FileNameX + "".ToString
-                    ToolTip1.SetToolTip(DateiTB, FileDir + Trenner + FileNameX + "".ToString)
+                    DateiTB.Text = FileDir + Trenner + FileNameX
+                    ToolTip1.SetToolTip(DateiTB, FileDir + Trenner + FileNameX)
 
                     MitteilungenTextBox.Text = DialogText1 + vbCrLf + vbCrLf +
                     DialogText3 + vbCrLf + vbCrLf +
@@ -255,8 +255,8 @@ Partial Public Class Import_Dialog
                 ImportStartButton.Enabled = False
 
                 DateiTB.ForeColor = SystemColors.WindowText
-                DateiTB.Text = FileDir + Trenner + FileNameX + "".ToString
-                ToolTip1.SetToolTip(DateiTB, FileDir + Trenner + FileNameX + "".ToString)
+                DateiTB.Text = FileDir + Trenner + FileNameX
+                ToolTip1.SetToolTip(DateiTB, FileDir + Trenner + FileNameX)
 
                 MitteilungenTextBox.Text = DialogText1 + vbCrLf + vbCrLf +
                 DialogText2 + vbCrLf
@@ -311,8 +311,8 @@ Partial Public Class Import_Dialog
                     ImportStartButton.Enabled = True
 
                     DateiTB.ForeColor = SystemColors.WindowText
-                    DateiTB.Text = FileDir + Trenner + FileNameX + "".ToString
-                    ToolTip1.SetToolTip(DateiTB, FileDir + Trenner + FileNameX + "".ToString)
+                    DateiTB.Text = FileDir + Trenner + FileNameX
+                    ToolTip1.SetToolTip(DateiTB, FileDir + Trenner + FileNameX)
 
                     MitteilungenTextBox.Text = DialogText1 + vbCrLf + vbCrLf +
                         DialogText6 + vbCrLf + vbCrLf +

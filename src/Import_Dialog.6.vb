@@ -201,7 +201,7 @@ Partial Public Class Import_Dialog
         Dim WBX As Excel.Workbook
         Dim WSX As Excel.Worksheet
 
-        WBX = APP.Workbooks.Open(FileDir & Trenner & FileNameX.ToString)
+        WBX = APP.Workbooks.Open(FileDir & Trenner & FileNameX)
         WSX = DirectCast(WBX.Worksheets(1), Excel.Worksheet)
         On Error GoTo 4000
 
@@ -273,7 +273,7 @@ Partial Public Class Import_Dialog
                 GoTo ImportError
             Else
 
-                My.Forms.CodeRechner.TextBoxEingabe.Text = CStr(WSX(CodeAdressTextX).Value.ToString)
+                My.Forms.CodeRechner.TextBoxEingabe.Text = WSX(CodeAdressTextX).Value.ToString
 
                 If NummerCheckBox.CheckState = CheckState.Checked Then
                     NummerAdressTextX = NummerSpalteAlpha & CStr(z)
@@ -352,7 +352,7 @@ ImportWeiter:
 
         On Error GoTo 4000
 
-        Dim DateiPfad As String = String.Concat(FileDir, Trenner, FileNameX).ToString
+        Dim DateiPfad As String = String.Concat(FileDir, Trenner, FileNameX)
         Dim MeineFileLinesX As Integer = System.IO.File.ReadLines(DateiPfad).Count()
         ' The lines are read with the system default encoding. The count from ReadLines above is
         ' used as the loop bound.
@@ -512,7 +512,7 @@ ImportWeiter:
         ' As in CSV_Sub, a runtime error stops the rest of the import and logs one message.
         On Error GoTo 4000
 
-        Dim DateiPfad As String = String.Concat(FileDir, Trenner, FileNameX).ToString
+        Dim DateiPfad As String = String.Concat(FileDir, Trenner, FileNameX)
         Dim MeineFileLinesX As Integer = System.IO.File.ReadLines(DateiPfad).Count()
         Dim zeilenX As String() = IO.File.ReadAllLines(DateiPfad, System.Text.Encoding.Default)
 

@@ -42,8 +42,7 @@ Partial Public Class Import_Dialog
             CodeRechner.CBISMD__Click()
         End If
 
-        Dim iFILEPATH = FileDir & Trenner & FileNameX
-        Dim strFILEPATH As String = (iFILEPATH).ToString
+        Dim strFILEPATH As String = FileDir & Trenner & FileNameX
         Dim Line = File.ReadLines(strFILEPATH).Count
         Dim Zeilen_Inhalt() As String
         Zeilen_Inhalt = File.ReadAllLines(strFILEPATH, System.Text.Encoding.Default)
@@ -66,9 +65,8 @@ Partial Public Class Import_Dialog
         IS_MC_Zaehler = 0
         IS_MD_Zaehler = 0
         Dim intText() As String
-        Dim x As Integer = Line
 
-        For ZeilenNr = 1 To x
+        For ZeilenNr = 1 To Line
             ImportErrorAufgetreten = 0
             ImportWarnungAufgetreten = 0
             ' Fields are split on "|" and the column numbers are 1-based, so
@@ -273,7 +271,6 @@ Partial Public Class Import_Dialog
         ' Positions found in inhalt_text are used to cut Clipboard.GetText() again for every
         ' field, so the clipboard must not change while the import runs.
         Dim inhalt_text As String = Clipboard.GetText()
-        Dim vbText As CompareMethod = CompareMethod.Text
         Dim TagGlobalNo As String = "GlobalNo>"
         Dim TagKeycode As String = "Keycode>"
         Dim TagKeyText As String = "KeyText>"
@@ -288,7 +285,7 @@ Partial Public Class Import_Dialog
             ' hit and only odd hits start a record. For "<GlobalNo>42</GlobalNo>" the first hit is
             ' the opening tag (odd, read) and the second is the closing tag (even, skipped). i_pos
             ' starts at 0, so the first search begins at character 1.
-            i_pos = InStr(i_pos + 1, inhalt_text, TagGlobalNo, vbText)
+            i_pos = InStr(i_pos + 1, inhalt_text, TagGlobalNo, CompareMethod.Text)
             If i_pos > 0 Then
                 iC_long += 1
             End If
@@ -328,13 +325,13 @@ Partial Public Class Import_Dialog
                     Dim eingabe As String
 
                     eingabe = CodeRechner.TextBoxEingabe.Text
-                    If eingabe.Length > 0 And eingabe.ToString.Length < 9 Then
+                    If eingabe.Length > 0 And eingabe.Length < 9 Then
                         IS_MC_Zaehler += 1
                     End If
-                    If eingabe.Length > 8 And eingabe.ToString.Length < 14 Then
+                    If eingabe.Length > 8 And eingabe.Length < 14 Then
                         IS_IK3_Zaehler += 1
                     End If
-                    If eingabe.Length > 13 And eingabe.ToString.Length < 18 Then
+                    If eingabe.Length > 13 And eingabe.Length < 18 Then
                         IS_MD_Zaehler += 1
                     End If
                 End If
