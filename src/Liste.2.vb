@@ -122,7 +122,7 @@ Partial Public Class Liste
 
     '################ Tastaturabfrage KeyDown-Event ####################################
     '#################F1 löst Aktion aus, wie das klicken des entsprechenden Befehls ####################################
-    Private Sub Form2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub Liste_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         TabelleListe_Cell_EndEdit()
 
         If e.KeyCode = Keys.F1 Then HilfeToolStripMenuItem_Click()

@@ -16,7 +16,7 @@ Partial Public Class Liste
         Dim iColCount As Integer
         Dim strStartRange As String
         Dim strEndRange As String
-        Dim EeeMi As String
+        Dim Spaltenbuchstabe As String
 
         TabelleListe_Cell_EndEdit()
 
@@ -51,13 +51,13 @@ StartExcelSpeichern:
             ErstellungExcel.Label1.Text = "Konvertiere Variablen..."
             ErstellungExcel.ProgressBar1.Value = 25
             'konvertiert 1 -> A ..  27 -> AA 28 -> AB für Kolummen
-            EeeMi = ConvertToLetter(iColCount)
+            Spaltenbuchstabe = ConvertToLetter(iColCount)
 
 
-            strStartRange = "A1:" & EeeMi & "1"
+            strStartRange = "A1:" & Spaltenbuchstabe & "1"
 
             ' For 26 columns and 10 rows this gives "A1:Z10", and the header range "A1:Z1".
-            strEndRange = "A1:" & EeeMi & iRowCount
+            strEndRange = "A1:" & Spaltenbuchstabe & iRowCount
             ErstellungExcel.Label1.Text = "Generiere Arbeitsblatt..."
             ErstellungExcel.ProgressBar1.Value = 30
 
@@ -204,9 +204,9 @@ Ende:
         'Rechnet Spaltennummer in Buchstaben um
         Dim iAlpha As Integer
         Dim iRemainder As Integer
-        Dim EeeMi As String
+        Dim Spaltenbuchstabe As String
 
-        EeeMi = ""
+        Spaltenbuchstabe = ""
 
         ' Dividing by 27 rather than 26 keeps column 26 a single letter: 26 -> iAlpha 0, remainder
         ' 26 -> "Z"; 27 -> iAlpha 1, remainder 27 - 26 = 1 -> "AA"; 28 -> "AB"; 52 -> iAlpha 1,
@@ -215,14 +215,14 @@ Ende:
         iRemainder = iCol - (iAlpha * 26)
 
         If iAlpha > 0 Then
-            EeeMi = Chr(iAlpha + 64)
+            Spaltenbuchstabe = Chr(iAlpha + 64)
         End If
 
         If iRemainder > 0 Then
-            EeeMi = EeeMi & Chr(iRemainder + 64)
+            Spaltenbuchstabe = Spaltenbuchstabe & Chr(iRemainder + 64)
         End If
 
-        ConvertToLetter = EeeMi
+        ConvertToLetter = Spaltenbuchstabe
     End Function
 
     Private Sub MenüExportText_komplett_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KomplettToolStripMenuItem.Click
@@ -396,9 +396,9 @@ Ende:
                 If My.Settings.Name = 1 Then
                     strName = TabelleListe.Rows(i).Cells(2).Value.ToString & txttrenn
                 End If
-                Dim strPing As String = ""
+                Dim strPin As String = ""
                 If My.Settings.PinX = 1 Then
-                    strPing = TabelleListe.Rows(i).Cells(3).Value.ToString & txttrenn
+                    strPin = TabelleListe.Rows(i).Cells(3).Value.ToString & txttrenn
                 End If
                 Dim strHex10 As String = ""
                 If My.Settings.Hex10 = 1 Then
@@ -492,7 +492,7 @@ Ende:
                 ' The output order is fixed by this concatenation, not by the order of the blocks
                 ' above: SV_SI (column 12) comes after ZXUA (11) and before Hex8 (13), so fields
                 ' keep the grid's column order 0 to 25.
-                strTemp = strLfd & strNr & strName & strPing & strHex10 & strIk3_10 & strIk3 & strIk2_10 _
+                strTemp = strLfd & strNr & strName & strPin & strHex10 & strIk3_10 & strIk3 & strIk2_10 _
                     & strIk2 & strZk16 & strZk & strZxua & strSvSI _
                     & strHEX8 & strHTS & strDorma & StrW34 & StrW32 & StrW26 _
                     & strTm & strISMC & StrMSBMC & StrLSBMC _

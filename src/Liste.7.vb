@@ -32,7 +32,7 @@ Partial Public Class Liste
                 Dim X2 As String = TabelleListe.Rows(iZähler).Cells(2).Value.ToString              ' Translation
                 Dim X2clean As String = ""
                 ' The name is free text, so characters such as & and < are escaped for the XML.
-                X2clean = CleanTranslation1(SecurityElement.Escape(X2))
+                X2clean = Utf8AlsAnsi(SecurityElement.Escape(X2))
                 Dim X3 As String = TabelleListe.Rows(iZähler).Cells(3).Value.ToString              ' Pincode
 
                 Zwischenablage = Zwischenablage & ("<AKey><No>" & X1 & "</No><GlobalNo>" & Col1 & "</GlobalNo><Keycode>" & Col8 & "</Keycode><KeyText>" & X2clean & "</KeyText><Pincode>" & X3 & "</Pincode><AlwaysValid>True</AlwaysValid></AKey>")
@@ -66,7 +66,7 @@ Partial Public Class Liste
                 Dim X1 As String = iZähler.ToString                                                ' Nummer
                 Dim X2 As String = TabelleListe.Rows(iZähler).Cells(2).Value.ToString              ' Translation
                 Dim X2clean As String = ""
-                X2clean = CleanTranslation1(SecurityElement.Escape(X2))
+                X2clean = Utf8AlsAnsi(SecurityElement.Escape(X2))
                 ' Apart from this column and the ISFormat flag, the layout matches the Keycode
                 ' export.
                 Dim Col23 As String = TabelleListe.Rows(iZähler).Cells(23).Value.ToString          ' {Winfem} ISKeycode
@@ -167,7 +167,7 @@ Partial Public Class Liste
         End If
 2900:
     End Sub
-    Private Function CleanTranslation1(ByVal str_Translation As String) As String
+    Private Function Utf8AlsAnsi(ByVal str_Translation As String) As String
         ' The UTF-8 bytes are read back with the system ANSI code page. ASCII text is unchanged,
         ' but under code page 1252 "ü" (bytes C3 BC) becomes the two characters "Ã¼". The result
         ' depends on the code page of the machine running it.
