@@ -98,10 +98,10 @@ Partial Public Class Liste
             CodeRechner.Titel = "Programm beenden"
             ' Read as MsgBoxStyle values, 1 is OKCancel, 32 the question icon, and 256 makes
             ' Cancel the default button.
-            CodeRechner.Typ = (0 + 1 + 256 + 32)
+            CodeRechner.Typ = vbOKCancel + vbDefaultButton2 + vbQuestion
             CodeRechner.Msg_Box()
             ' Only Cancel (2) keeps the window open.
-            If CodeRechner.Schaltfläche = 2 Then
+            If CodeRechner.Schaltfläche = vbCancel Then
                 e.Cancel = True '...die Form nicht schließen
                 CodeRechner.NotifyIconMenuStrip.Enabled = True
             End If
@@ -146,7 +146,7 @@ Partial Public Class Liste
 200:
         CodeRechner.Meldung = "   Hilfedatei nicht gefunden" & vbCr & "                     oder" & vbCr & "kein Akrobat Reader installiert."
         CodeRechner.Titel = "Fehler"
-        CodeRechner.Typ = 16
+        CodeRechner.Typ = vbCritical
         CodeRechner.Msg_Box()
 300:
         On Error GoTo 0
@@ -199,12 +199,12 @@ Partial Public Class Liste
 
             CodeRechner.Meldung = "Die Liste wirklich komplett und unwiederuflich löschen?"
             CodeRechner.Titel = "Sicherheitsanfrage"
-            CodeRechner.Typ = (0 + 1 + 256 + 32)
+            CodeRechner.Typ = vbOKCancel + vbDefaultButton2 + vbQuestion
             CodeRechner.Msg_Box()
 
-            If CodeRechner.Schaltfläche = 1 Then
+            If CodeRechner.Schaltfläche = vbOK Then
                 GoTo löschen1
-            ElseIf CodeRechner.Schaltfläche = 2 Then
+            ElseIf CodeRechner.Schaltfläche = vbCancel Then
                 '######## Wenn Nein gewählt wird, die Hintergründe wieder Weiß einfärben ########
                 For zeilen = 1 To zeilenmax
                     For cols = 0 To spaltenmax
@@ -253,12 +253,12 @@ fokus1:
 
             CodeRechner.Meldung = "Die letzte Zeile wirklich unwiederuflich löschen?"
             CodeRechner.Titel = "Sicherheitsanfrage"
-            CodeRechner.Typ = (0 + 1 + 256 + 32)
+            CodeRechner.Typ = vbOKCancel + vbDefaultButton2 + vbQuestion
             CodeRechner.Msg_Box()
 
-            If CodeRechner.Schaltfläche = 1 Then
+            If CodeRechner.Schaltfläche = vbOK Then
                 GoTo löschen
-            ElseIf CodeRechner.Schaltfläche = 2 Then
+            ElseIf CodeRechner.Schaltfläche = vbCancel Then
 
                 '######## Wenn Nein gewählt wird, den Hintergrund wieder Weiß einfärben ########
                 For cols = 0 To spaltenmax
@@ -296,14 +296,14 @@ löschen:
         CodeRechner.Titel = "Sicherheitsanfrage"
         ' This is the same RetryCancel box as in the single-row delete. An answer of 4 means the
         ' newly marked row is deleted too.
-        CodeRechner.Typ = (0 + 4 + 1 + 256 + 32)
+        CodeRechner.Typ = vbRetryCancel + vbDefaultButton2 + vbQuestion
         CodeRechner.Msg_Box()
 
         ' Retry jumps back to the delete step, which removes the marked row without asking again.
-        If CodeRechner.Schaltfläche = 4 Then
+        If CodeRechner.Schaltfläche = vbRetry Then
 
             GoTo löschen
-        ElseIf CodeRechner.Schaltfläche = 2 Then
+        ElseIf CodeRechner.Schaltfläche = vbCancel Then
 
             '######## Wenn Nein gewählt wird, den Hintergrund wieder Weiß einfärben ########
             For cols = 0 To spaltenmax
@@ -378,12 +378,12 @@ löschen:
 
             CodeRechner.Meldung = "Achtung, Das Löschen lässt sich nicht rückgängig machen!" & vbCr & "Die angegebene Zeile wird gelöscht," & vbCr & "und alle nachfolgenden Zeilen rücken hoch!"
             CodeRechner.Titel = "Warnung"
-            CodeRechner.Typ = (0 + 1 + 256 + 32)
+            CodeRechner.Typ = vbOKCancel + vbDefaultButton2 + vbQuestion
             CodeRechner.Msg_Box()
-            If CodeRechner.Schaltfläche = 1 Then
+            If CodeRechner.Schaltfläche = vbOK Then
 
                 GoTo 2250
-            ElseIf CodeRechner.Schaltfläche = 2 Then
+            ElseIf CodeRechner.Schaltfläche = vbCancel Then
                 '######## Wenn Nein gewählt wird, den Hintergrund der Löschzeile wieder weiß einfärben ########
 
                 For Zeilen = 0 To spaltenmax
@@ -407,7 +407,6 @@ löschen:
             ziln = ziln - 1
             ' alle nachfolgenden positionen in der spalte "Laufende Nummer" eine Nummer nach oben setzen
             Dim ii As Integer = 1
-            Dim zz As Integer = 1
             For ii = 1 To ziln                                              ' Anzahl = zeile minus Kopfzeile
                 ' Renumbering keeps each row's Lfd equal to its row index. That is what lets the
                 ' number typed into the input box be used directly as an index into Rows.
@@ -422,13 +421,13 @@ löschen:
             CodeRechner.Titel = "Sicherheitsanfrage"
             ' Read as MsgBoxStyle values, 4 + 1 makes 5, RetryCancel, with the second button as
             ' default. That is why the answer to repeat is compared with 4 (Retry) rather than 1.
-            CodeRechner.Typ = (0 + 4 + 1 + 256 + 32)
+            CodeRechner.Typ = vbRetryCancel + vbDefaultButton2 + vbQuestion
             CodeRechner.Msg_Box()
 
-            If CodeRechner.Schaltfläche = 4 Then
+            If CodeRechner.Schaltfläche = vbRetry Then
 
                 GoTo 2200
-            ElseIf CodeRechner.Schaltfläche = 2 Then
+            ElseIf CodeRechner.Schaltfläche = vbCancel Then
 
                 GoTo 2600
             End If
@@ -443,7 +442,7 @@ löschen:
 2400:        '######## Wenn Buchstaben statt Zahlen eingegeben werden ###########
 
         CodeRechner.Meldung = "Es sind nur Ziffern erlaubt!"
-        CodeRechner.Typ = 16
+        CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler bei der Eingabe"
         CodeRechner.Msg_Box()
         GoTo 2200
@@ -451,7 +450,7 @@ löschen:
         '######## Fehler-Ende wenn die eingegebene Zeilennummer größer ist, als die größte genutzte Zeile oder aktuelle Zeilennummer durch das Löschen irgendwie größer geworden ist ####################################
 2500:
         CodeRechner.Meldung = "              Irgend etwas bei deinen Eingaben stimmt nicht," & vbCr & "bzw. es sind nur Ziffern im Bereich der tatsächlichen (laufenden) Zeilennummern erlaubt!"
-        CodeRechner.Typ = 16
+        CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler bei der Eingabe"
         CodeRechner.Msg_Box()
         Exit Sub

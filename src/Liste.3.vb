@@ -21,7 +21,7 @@ Partial Public Class Liste
             GoTo L0
         Else
             'Dateiformat filtern nach Version.
-            If CodeRechner.xlVerDec < CDec(12) Then
+            If CodeRechner.xlVerDec < 12 Then
                 SaveFileDialog.Filter = "*.xls|*.xls"
             Else
                 SaveFileDialog.Filter = "*.xlsx|*.xlsx"
@@ -31,7 +31,7 @@ Partial Public Class Liste
         End If
 L0: '1000:
         CodeRechner.Meldung = "Unbekander Fehler!" & ControlChars.Cr & "Möglicherweise kein Microsoft Excel installiert," & ControlChars.Cr & "Versuche jetzt trotzdem im Open XML Format zu speichern."
-        CodeRechner.Typ = CDec(0 + 16)
+        CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler!"
         CodeRechner.Msg_Box()
         SaveFileDialog.Filter = "*.xlsx|*.xlsx"
@@ -82,39 +82,39 @@ L1: '2000:
 #Region "Menü"
     Private Sub MouseOverMenü0() Handles Menü2.MouseMove
         ' The window is raised only when the Autofocus setting is 1.
-        If My.Settings.Autofocus = CDec(1) Then Me.BringToFront()
+        If My.Settings.Autofocus = 1 Then Me.BringToFront()
         ' Hovering a menu commits pending cell edits, so a menu command works on the values shown
         ' in the grid.
         TabelleListe_Cell_EndEdit()
     End Sub
     Private Sub MouseOverMenü1(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateiToolStripMenuItem.MouseHover
-        If My.Settings.Autofocus = CDec(1) Then Me.BringToFront()
+        If My.Settings.Autofocus = 1 Then Me.BringToFront()
         TabelleListe_Cell_EndEdit()
     End Sub
     Private Sub MouseOverMenü2() Handles ToolsToolStripMenuItem.MouseHover
-        If My.Settings.Autofocus = CDec(1) Then Me.BringToFront()
+        If My.Settings.Autofocus = 1 Then Me.BringToFront()
         TabelleListe_Cell_EndEdit()
     End Sub
     Private Sub MouseOverMenü3() Handles BearbeitenToolStripMenuItem.MouseHover
-        If My.Settings.Autofocus = CDec(1) Then Me.BringToFront()
+        If My.Settings.Autofocus = 1 Then Me.BringToFront()
         TabelleListe_Cell_EndEdit()
     End Sub
     Private Sub MouseOverMenü4() Handles MenuDummy.MouseMove
-        If My.Settings.Autofocus = CDec(1) Then Me.BringToFront()
+        If My.Settings.Autofocus = 1 Then Me.BringToFront()
         TabelleListe_Cell_EndEdit()
     End Sub
 #End Region
 
 #Region "Liste"
     Private Sub MouseOverListe() Handles TabelleListe.MouseMove
-        If My.Settings.Autofocus = CDec(1) Then Me.BringToFront()
+        If My.Settings.Autofocus = 1 Then Me.BringToFront()
     End Sub
     Private Sub MehrereZeilenLöschenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MehrereZeilenLöschenToolStripMenuItem.Click
         Dim a, i, j, p, l, Start, Endl, AnzahlZeilenAlt, AnzahlZeilenNew, w, Zeile, Spalte, Spaltenanzahl As Integer
         'Var:
         Dim Start1, Start2 As Integer
         Dim Title, Titel As String
-        Dim Frage1, Frage2, FragenTitel1, FragenTitel2 As String
+        Dim Frage1, Frage2 As String
         Dim Ergebnis As String
         Dim Meldung As String
         'Def:
@@ -141,7 +141,7 @@ L1: '2000:
             ' With 8 rows the highest accepted value is 7.
             If (Start + 1) > AnzahlZeilenAlt Then GoTo L8 ' Fehlerbehandlung, bei Zeilennummern größer als in der DB vorhanden.
             '-----------------------------------------------------------------
-            If My.Settings.Allgemeine_Warnungen = CDec(1) Then GoTo L1
+            If My.Settings.Allgemeine_Warnungen = 1 Then GoTo L1
             For l = 0 To Spaltenanzahl
                 TabelleListe.Rows(Start).Cells(l).Style.BackColor = Color.Red
             Next
@@ -169,7 +169,7 @@ L1:         Meldung = "Letzte Laufende Nummer der zu löschenden Zeilen eingeben
 
 L1a:        If Start = Endl Then GoTo L4
             '-----------------------------------------------------------------
-            If My.Settings.Allgemeine_Warnungen = CDec(1) Then GoTo 2150
+            If My.Settings.Allgemeine_Warnungen = 1 Then GoTo 2150
             ' Start1 is the lower bound and Start2 the higher one. The cancel branches under L5
             ' and L6 use the same pair to remove the red highlight, so they must be set before
             ' those are reached.
@@ -195,16 +195,16 @@ L1a:        If Start = Endl Then GoTo L4
         End If
 L2:
         '------------------------------------------------------------------
-2200:   codeRechner.Meldung = "Es sind nur Ziffern größer 0 erlaubt!" & ControlChars.Cr & " Freilassen ist auch möglich."
-        CodeRechner.Typ = CDec(0 + 16)
+2200:   CodeRechner.Meldung = "Es sind nur Ziffern größer 0 erlaubt!" & ControlChars.Cr & " Freilassen ist auch möglich."
+        CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler bei der Eingabe"
         CodeRechner.Msg_Box()
         '------------------------------------------------------------------
         GoTo 2000
 L3:
         '------------------------------------------------------------------
-2250:   codeRechner.Meldung = "Es sind nur Ziffern größer 0 erlaubt!" & ControlChars.Cr & " Freilassen ist auch möglich."
-        CodeRechner.Typ = CDec(0 + 16)
+2250:   CodeRechner.Meldung = "Es sind nur Ziffern größer 0 erlaubt!" & ControlChars.Cr & " Freilassen ist auch möglich."
+        CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler bei der Eingabe"
         CodeRechner.Msg_Box()
         '------------------------------------------------------------------
@@ -212,15 +212,15 @@ L3:
 L4: '--------------------- Wenn die 1. Zeile gleich der letzten Zeile ist:
         '2400:
         '-----------------------------------------------------------------
-        If My.Settings.Allgemeine_Warnungen = CDec(1) Then GoTo 2405
+        If My.Settings.Allgemeine_Warnungen = 1 Then GoTo 2405
         Meldung = "Achtung, Das Löschen lässt sich nicht rückgängig machen!" & vbCr & "Alle angegebenen Zeilen werden gelöscht," & vbCr & "und alle nachfolgenden Zeilen rücken hoch!"
         Titel = "Warnung"
-        codeRechner.Meldung = Meldung
-        codeRechner.Typ = CDec(33 + 256) ' Fragezeichen-Symbol und OK-Abbrechen-Button
-        codeRechner.Titel = Titel
-        codeRechner.Msg_Box()
+        CodeRechner.Meldung = Meldung
+        CodeRechner.Typ = vbOKCancel + vbQuestion + vbDefaultButton2
+        CodeRechner.Titel = Titel
+        CodeRechner.Msg_Box()
         ' Button value 2 cancels: the highlight is reset and nothing is deleted.
-        If codeRechner.Schaltfläche = CDec(2) Then
+        If CodeRechner.Schaltfläche = vbCancel Then
             '-----------------------------------------------------------------
             For l = 0 To Spaltenanzahl
                 TabelleListe.Rows(Start).Cells(l).Style.BackColor = Color.White
@@ -244,14 +244,14 @@ L4: '--------------------- Wenn die 1. Zeile gleich der letzten Zeile ist:
         GoTo L10 'Ins Menü zurück!
 L5: '-------------------- Wenn die 1. Zeile größer als die letzte Zeile ist wird umsortiert.
         '-----------------------------------------------------------------
-2410:   If My.Settings.Allgemeine_Warnungen = CDec(1) Then GoTo 2415
+2410:   If My.Settings.Allgemeine_Warnungen = 1 Then GoTo 2415
         Meldung = "Achtung, Das Löschen lässt sich nicht rückgängig machen!" & vbCr & "Alle angegebenen Zeilen werden gelöscht," & vbCr & "und alle nachfolgenden Zeilen rücken hoch!"
         Titel = "Warnung"
-        codeRechner.Meldung = Meldung
-        codeRechner.Typ = CDec(33 + 256) ' Fragezeichen-Symbol und OK-Abbrechen-Button
-        codeRechner.Titel = Titel
-        codeRechner.Msg_Box()
-        If codeRechner.Schaltfläche = CDec(2) Then
+        CodeRechner.Meldung = Meldung
+        CodeRechner.Typ = vbOKCancel + vbQuestion + vbDefaultButton2
+        CodeRechner.Titel = Titel
+        CodeRechner.Msg_Box()
+        If CodeRechner.Schaltfläche = vbCancel Then
             '-----------------------------------------------------------------
             For p = Start1 To Start2
                 For l = 0 To Spaltenanzahl
@@ -278,14 +278,14 @@ L5: '-------------------- Wenn die 1. Zeile größer als die letzte Zeile ist wi
         Exit Sub 'Ins Menü zurück!
 L6:
         '-----------------------------------------------------------------
-2420:   If My.Settings.Allgemeine_Warnungen = CDec(1) Then GoTo 2425
+2420:   If My.Settings.Allgemeine_Warnungen = 1 Then GoTo 2425
         Meldung = "Achtung, Das Löschen lässt sich nicht rückgängig machen!" & vbCr & "Alle angegebenen Zeilen werden gelöscht," & vbCr & "und alle nachfolgenden Zeilen rücken hoch!"
         Titel = "Warnung"
-        codeRechner.Meldung = Meldung
-        codeRechner.Typ = CDec(33 + 256) ' Fragezeichen-Symbol und OK-Abbrechen-Button
-        codeRechner.Titel = Titel
-        codeRechner.Msg_Box()
-        If codeRechner.Schaltfläche = CDec(2) Then
+        CodeRechner.Meldung = Meldung
+        CodeRechner.Typ = vbOKCancel + vbQuestion + vbDefaultButton2
+        CodeRechner.Titel = Titel
+        CodeRechner.Msg_Box()
+        If CodeRechner.Schaltfläche = vbCancel Then
             '-----------------------------------------------------------------
             For p = Start1 To Start2
                 For l = 0 To Spaltenanzahl
@@ -312,8 +312,8 @@ L6:
 L8: '------------------- Fehlerbehandlung unbekannter Art.
         '2500:
         '------------------------------------------------------------------
-        codeRechner.Meldung = "Irgend etwas bei deinen Eingaben stimmt nicht!" & vbCr & vbCr & "Es sind nur Ziffern im Bereich der tatsächlichen (laufenden) Zeilennummern erlaubt!"
-        CodeRechner.Typ = CDec(0 + 16)
+        CodeRechner.Meldung = "Irgend etwas bei deinen Eingaben stimmt nicht!" & vbCr & vbCr & "Es sind nur Ziffern im Bereich der tatsächlichen (laufenden) Zeilennummern erlaubt!"
+        CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler bei der Eingabe"
         CodeRechner.Msg_Box()
         '------------------------------------------------------------------
@@ -321,13 +321,13 @@ L8: '------------------- Fehlerbehandlung unbekannter Art.
 L9: '-------------------- Fehlerbehandlung bei Abbruch! 
         '2550:
         '-----------------------------------------------------------------
-        If My.Settings.Allgemeine_Warnungen = CDec(1) Then GoTo L10
+        If My.Settings.Allgemeine_Warnungen = 1 Then GoTo L10
         Meldung = "Abbruch durch Benutzer," & vbCr & "oder mindestens ein Eingabefeld war leer!" & vbCr & "Es gibt somit nichts zu tun."
         Titel = "Abbruch"
-        codeRechner.Meldung = Meldung
-        codeRechner.Typ = CDec(0)
-        codeRechner.Titel = Titel
-        codeRechner.Msg_Box()
+        CodeRechner.Meldung = Meldung
+        CodeRechner.Typ = vbOKOnly
+        CodeRechner.Titel = Titel
+        CodeRechner.Msg_Box()
         '-----------------------------------------------------------------
 L10:    '2600:
     End Sub

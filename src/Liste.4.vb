@@ -108,10 +108,8 @@ Partial Public Class Liste
             Code_Rechner.ErstellungExcel.Label1.Text = "Fülle Arbeitsblatt..."
             Code_Rechner.ErstellungExcel.ProgressBar1.Value = 84
             Dim Spaltenindex As Integer = 0 'Spaltenindex der vorhandenen Zellen
-            Dim aktBuchstabe As Char = Chr(Spaltenindex + 65) 'Startspalte
 
             'Abweichende benötigte Spalten und Reihenfolge
-            Dim sMissing As Object = System.Reflection.Missing.Value
             ' ZA2 is the grid column being read. The blocks below follow the grid's column order,
             ' Lfd first and LSBMD last, so moving, adding or removing a block shifts every later
             ' column unless the grid changes the same way.
@@ -600,13 +598,11 @@ Partial Public Class Liste
 
             Code_Rechner.CodeRechner.Meldung = "Erfolgreich exportiert nach: " & FileDir & Trenner & FileName.ToString & vbCr & vbCr & "Möchten Sie die eben erzeugte Datei öffnen?"
             Code_Rechner.CodeRechner.Titel = "Export komplett"
-            ' 36 = 4 (vbYesNo) + 32 (vbQuestion).
-            Code_Rechner.CodeRechner.Typ = 36 ' vbYesNo + vbQuestion
+            Code_Rechner.CodeRechner.Typ = vbYesNo + vbQuestion
             Code_Rechner.CodeRechner.Msg_Box()
             Select Case Code_Rechner.CodeRechner.Schaltfläche
-                ' Schaltfläche holds the MsgBox result, where 6 is vbYes. Any other answer ends
-                ' without opening the file.
-                Case Is = 6 'Ja
+                ' Any other answer than vbYes ends without opening the file.
+                Case Is = vbYes 'Ja
                     ' Only the open attempt goes to 2200, so a failure here gives the preview
                     ' message, not the save message.
                     On Error GoTo 2200
@@ -625,7 +621,7 @@ Partial Public Class Liste
 
         Code_Rechner.CodeRechner.Meldung = "Unbekander Fehler!" & vbCr & "Möglicherweise kein Microsoft Excel installiert," & vbCr & "Installiertes Office oder Excel erforderlich!"
         ' 16 is vbCritical: error icon with an OK button only.
-        Code_Rechner.CodeRechner.Typ = 16
+        Code_Rechner.CodeRechner.Typ = vbCritical
         Code_Rechner.CodeRechner.Titel = "Fehler!"
         Code_Rechner.CodeRechner.Msg_Box()
         If WorkBook IsNot Nothing Then WorkBook.Close()
@@ -639,7 +635,7 @@ Partial Public Class Liste
         ' message refers to is not covered by it.
         Code_Rechner.CodeRechner.SendToBack()
         Code_Rechner.CodeRechner.Meldung = "Abruch durch Benutzer, keine Administratorrechte oder nicht erlaubte Sonderzeichen im Dateiname!" & vbCr & vbCr & "(Datei schon geöffnet oder Systemordner (C:\) anstelle von " & vbCr & "Eigene Dateien od. Desktop als Speicherpfad ausgewählt?)" & vbCr & vbCr & "Hinweis:" & vbCr & "Bei Abbruch eines Überschreibens einer vorandenen Datei versucht Excel nachfolgend trotzdem zu speichern. Da das Infofenster nicht in der Taskleiste angezeigt wird und der Coderechner dieses überdecken kann und solange auch nicht reagiert, werden jetzt alle Fenster kurz minimiert. Sollte die Speicherabfrage nicht auffindbar sein, weitere Fenster minimieren oder Excel über den Taskmanager beenden."
-        Code_Rechner.CodeRechner.Typ = 16
+        Code_Rechner.CodeRechner.Typ = vbCritical
         Code_Rechner.CodeRechner.Titel = "Fehler!"
         Code_Rechner.CodeRechner.Msg_Box()
         ' Both windows are minimized while the workbook is closed and Excel quits, as the message
@@ -656,7 +652,7 @@ Partial Public Class Liste
         Code_Rechner.ErstellungExcel.Close()
 
         Code_Rechner.CodeRechner.Meldung = "Exceltabelle konnte nicht zur Vorschau geöffnet werden!"
-        Code_Rechner.CodeRechner.Typ = 16
+        Code_Rechner.CodeRechner.Typ = vbCritical
         Code_Rechner.CodeRechner.Titel = "Fehler!"
         Code_Rechner.CodeRechner.Msg_Box()
         If WorkBook IsNot Nothing Then WorkBook.Close()

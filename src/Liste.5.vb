@@ -87,7 +87,6 @@ Partial Public Class Liste
                 XLS_WKS.Range("Z1").ColumnWidth = If(My.Settings.ISMD = CheckState.Unchecked, 0, 18)
                 .Label1.Text = "Fülle Arbeitsblatt..."
                 .ProgressBar1.Value = 93
-                Dim missingValue As Object = System.Reflection.Missing.Value
                 Dim RowCounter As Integer
                 Dim ColumnCounter As Integer
                 ' Grid row 0 lands in sheet row 1, the row made bold above, so the grid's first
@@ -120,11 +119,9 @@ Partial Public Class Liste
                 .Meldung = "Erfolgreich exportiert nach: " & FileDir & Trenner & FileName.ToString & ControlChars.Cr _
                 & ControlChars.Cr & "Möchten Sie die eben erzeugte Datei öffnen?"
                 .Titel = "Export komplett"
-                ' 36 is MsgBoxStyle.Question (32) plus YesNo (4); 6 below matches
-                ' MsgBoxResult.Yes.
-                .Typ = 36
+                .Typ = vbYesNo + vbQuestion
                 .Msg_Box()
-                If .Schaltfläche = 6 Then
+                If .Schaltfläche = vbYes Then
                     ' Only a failure to open the saved file reaches 2200; the file itself is
                     ' already written.
                     On Error GoTo 2200
@@ -141,7 +138,7 @@ Partial Public Class Liste
         CodeRechner.Meldung = "Unbekander Fehler!" & Chr(13) & "Möglicherweise kein Microsoft Excel installiert," & Chr(13) _
         & "Installiertes Office oder Excel erforderlich!"
         ' 16 is MsgBoxStyle.Critical; the other error messages use it too.
-        CodeRechner.Typ = 16
+        CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler!"
         CodeRechner.Msg_Box()
         If Mappe_ExcelListe IsNot Nothing Then Mappe_ExcelListe.Close()
@@ -156,7 +153,7 @@ Partial Public Class Liste
                               & ControlChars.Cr & ControlChars.Cr & "(Datei schon geöffnet oder Systemordner (C:\) anstelle von " _
                               & ControlChars.Cr & "Eigene Dateien od. Desktop als Speicherpfad ausgewählt?)" _
                               & ControlChars.Cr & ControlChars.Cr & "Hinweis:" & ControlChars.Cr & "Bei Abbruch eines Überschreibens einer vorandenen Datei versucht Excel nachfolgend trotzdem zu speichern. Da das Infofenster nicht in der Taskleiste angezeigt wird und der Coderechner dieses überdecken kann und solange auch nicht reagiert, werden jetzt alle Fenster kurz minimiert. Sollte die Speicherabfrage nicht auffindbar sein, weitere Fenster minimieren oder Excel über den Taskmanager beenden."
-        CodeRechner.Typ = 16
+        CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler!"
         CodeRechner.Msg_Box()
         ' Both windows are minimized while the workbook closes and Excel quits, so a hidden Excel
@@ -173,7 +170,7 @@ Partial Public Class Liste
         ' Bei Fehler 2200 = Abbruch 
         ErstellungExcel.Close()
         CodeRechner.Meldung = "Exceltabelle konnte nicht zur Vorschau geöffnet werden!"
-        CodeRechner.Typ = 16
+        CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler!"
         CodeRechner.Msg_Box()
         If Mappe_ExcelListe IsNot Nothing Then Mappe_ExcelListe.Close()

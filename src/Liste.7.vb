@@ -127,7 +127,7 @@ Partial Public Class Liste
                 On Error GoTo 2000
                 ' False overwrites an existing file. Code page 1252 writes one byte per character,
                 ' so characters outside that code page are not kept as they are.
-                Dim FILE_1 As New System.IO.StreamWriter(FileInfo.DirectoryName & Rück & FileInfo.Name.ToString, False, Encoding.GetEncoding(1252))
+                Dim FILE_1 As New System.IO.StreamWriter(FileInfo.DirectoryName & Rück & FileInfo.Name, False, Encoding.GetEncoding(1252))
 
                 ' Gehe alle Einträge der Liste Panel-Config-Export durch und greife die gewünschten Einträge:
                 ' Alles nur noch einzeln mit kleinen X-en
@@ -179,8 +179,7 @@ Partial Public Class Liste
         Dim Zwischenablage As String = ""
 
         CodeRechner.Meldung = "Die Datenträgerliste ist leer, es gibt nichts zu tun!"
-        ' 64 is the MsgBox value for the Information icon.
-        CodeRechner.Typ = 64
+        CodeRechner.Typ = vbInformation
         CodeRechner.Titel = "Info"
         CodeRechner.Msg_Box()
 
@@ -194,7 +193,7 @@ Partial Public Class Liste
                               "Nummer und Name können in der Liste nachträglich noch editiert werden." & vbCr & vbCr &
                               "Der Inhalt der Zwischenablage bleibt beim Schließen der Liste erhalten, ein Beenden des Hauptprogramms löscht die Zwischenablage."
 
-        CodeRechner.Typ = 64
+        CodeRechner.Typ = vbInformation
         CodeRechner.Titel = "Info"
         CodeRechner.Msg_Box()
 
@@ -202,7 +201,7 @@ Partial Public Class Liste
     End Function
     Private Function MSG_BOX2() As String
         CodeRechner.Meldung = "Die Datei wurde erstellt."
-        CodeRechner.Typ = 64
+        CodeRechner.Typ = vbInformation
         CodeRechner.Titel = "Info"
         CodeRechner.Msg_Box()
 
@@ -444,8 +443,6 @@ Partial Public Class Liste
         Dim CellRect As Rectangle = New Rectangle
         ' NoClip: under Mono the printer graphics clip text in device pixels and drop every cell text.
         Dim CellFormat As New StringFormat(StringFormatFlags.NoClip)
-        Dim SeitenWidth As Decimal
-        Dim SeitenHeight As Decimal
         Dim LeftMargin As Decimal
         Dim RightMargin As Decimal
         Dim TopMargin As Decimal
