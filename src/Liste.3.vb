@@ -136,7 +136,7 @@ L1: '2000:
             Start = CInt(Ergebnis) 'Ergebnis hat irgend einen Wert, mit dem wir weiter arbeiten müssen. (Dieser wurde eben geprüft)
 
             ' 0 is accepted, so row 0 itself can be selected for deletion.
-            If Start < CInt(0) Then GoTo L8 ' Fehlerbehandlung, bei Eingabe von Zeilennummern kleiner Null!
+            If Start < 0 Then GoTo L8 ' Fehlerbehandlung, bei Eingabe von Zeilennummern kleiner Null!
             ' The running number equals the row index, so valid input runs from 0 to RowCount-1.
             ' With 8 rows the highest accepted value is 7.
             If (Start + 1) > AnzahlZeilenAlt Then GoTo L8 ' Fehlerbehandlung, bei Zeilennummern größer als in der DB vorhanden.
@@ -164,7 +164,7 @@ L1:         Meldung = "Letzte Laufende Nummer der zu löschenden Zeilen eingeben
             If Ergebnis = "" Then GoTo L3
             Endl = CInt(Ergebnis) 'Ergebnis hat irgend einen Wert, mit dem wir weiter arbeiten müssen. (Dieser wurde eben geprüft)
             'Ergebnis hat irgend einen Wert, mit dem wir weiter arbeiten müssen
-            If Endl < CInt(0) Then GoTo L8 ' Fehlerbehandlung, bei Eingabe von Zeilennummern kleiner Null!
+            If Endl < 0 Then GoTo L8 ' Fehlerbehandlung, bei Eingabe von Zeilennummern kleiner Null!
             If (Endl + 1) > AnzahlZeilenAlt Then GoTo L8 ' Fehlerbehandlung, bei Zeilennummern größer als in der DB vorhanden.
 
 L1a:        If Start = Endl Then GoTo L4

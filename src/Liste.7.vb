@@ -512,7 +512,7 @@ Partial Public Class Liste
                 ' Printing starts at grid row DGVZeilenIndex, so row 0 prints only on the first
                 ' page, read from the grid like any other row.
                 Praefix = TabelleListe.Rows(DruckZeile + DGVZeilenIndex).Cells(DruckSpalte).Value.ToString
-                CellRect = New Rectangle(CInt(CurrentX), CInt(CurrentY), SpaltenBreiten.Item(DruckSpalte), TextHöhe)
+                CellRect = New Rectangle(CurrentX, CurrentY, SpaltenBreiten.Item(DruckSpalte), TextHöhe)
                 ' Hidden columns draw nothing and do not move CurrentX.
                 If Not TabelleListe.Columns(DruckSpalte).Visible Then
                     ' Das Einzige, was wir tun, ist die Breite aller nicht sichtbaren Spalten auf Null zu setzen
@@ -550,15 +550,15 @@ Partial Public Class Liste
                     CellRect = New Rectangle(TextX, CurrentY, SpaltenBreiten.Item(DruckSpalte), TextHöhe)
 
                     e.Graphics.DrawString(Praefix, TabelleListe.Font, Brushes.Black, CellRect, CellFormat)
-                    CurrentX = CInt(CurrentX) + SpaltenBreiten.Item(DruckSpalte)
+                    CurrentX = CurrentX + SpaltenBreiten.Item(DruckSpalte)
                 End If
 3000:
                 DruckSpalte = DruckSpalte + 1
             Loop While DruckSpalte <= LastSpalte
             CurrentX = CInt(LeftMargin)
-            CurrentY = CInt(CurrentY) + TextHöhe
+            CurrentY = CurrentY + TextHöhe
             DruckZeile = DruckZeile + 1
-        Loop While DruckZeile + DGVZeilenIndex <= LastZeile AndAlso (DruckerHeight + TopMargin) >= (CDec(CurrentY) + TextHöhe)
+        Loop While DruckZeile + DGVZeilenIndex <= LastZeile AndAlso (DruckerHeight + TopMargin) >= (CurrentY + TextHöhe)
 
         ' Sammelt e.HasMorePages  From      ' Prüft, ob die Zeilenanzahl überschritte ist
         If (DruckZeile + DGVZeilenIndex > LastZeile) Then
