@@ -11,7 +11,7 @@ Partial Public Class CodeRechner
     ''' 528 - 478 gives 50.
     ''' </summary>
     Public CR_BreiteDiff As Integer = CR_BreiteGross - CR_BreiteKlein
-    Public CodrechnerXdiff As Decimal = 0
+    Public CodeRechnerXdiff As Decimal = 0
     Public ListeXdiff As Decimal = 0
 
     Dim BList As New ArrayList

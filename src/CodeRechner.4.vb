@@ -160,9 +160,9 @@ Partial Public Class CodeRechner
 
             'veränderte Einstellungen wieder zurücksetzen
             My.Settings.Reload()
-            ' The main form is pushed left by CodrechnerXdiff and Liste is placed to its right at
+            ' The main form is pushed left by CodeRechnerXdiff and Liste is placed to its right at
             ' width - ListeXdiff, both at the top edge.
-            Location = New Point(Convert.ToInt32(-CodrechnerXdiff), 0)
+            Location = New Point(Convert.ToInt32(-CodeRechnerXdiff), 0)
             Liste.Show()
 
             If Me.WindowState = FormWindowState.Normal Then

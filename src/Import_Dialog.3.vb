@@ -114,7 +114,7 @@ Partial Public Class Import_Dialog
             Liste.Location = New Point(CodeRechner.Size.Width - CodeRechner.ListeXdiff, 0)
             Liste.BringToFront()
             Liste.Enabled = True
-            CodeRechner.Location = New Point(-CodeRechner.CodrechnerXdiff, 0)
+            CodeRechner.Location = New Point(-CodeRechner.CodeRechnerXdiff, 0)
         Else
             ' Mono ignores Close on a disabled form; ExternImport disabled the list.
             Liste.Enabled = True

@@ -180,9 +180,9 @@ Partial Public Class Import_Dialog
 
         My.Forms.CodeRechner.Liste_Reorganisieren()
 
-        ' Places the dialog at the left edge, shifted by CodrechnerXdiff. The list takes the rest
+        ' Places the dialog at the left edge, shifted by CodeRechnerXdiff. The list takes the rest
         ' of the working area's width to its right, at the same height.
-        Location = New Point(CInt(-My.Forms.CodeRechner.CodrechnerXdiff), 0)
+        Location = New Point(CInt(-My.Forms.CodeRechner.CodeRechnerXdiff), 0)
 
         My.Forms.Liste.Height = Me.Height
         My.Forms.Liste.Width = My.Computer.Screen.WorkingArea.Width - Me.Width
