@@ -620,7 +620,6 @@ Partial Public Class Liste
         Code_Rechner.ErstellungExcel.Close()
 
         Code_Rechner.CodeRechner.Meldung = "Unbekander Fehler!" & vbCr & "Möglicherweise kein Microsoft Excel installiert," & vbCr & "Installiertes Office oder Excel erforderlich!"
-        ' 16 is vbCritical: error icon with an OK button only.
         Code_Rechner.CodeRechner.Typ = vbCritical
         Code_Rechner.CodeRechner.Titel = "Fehler!"
         Code_Rechner.CodeRechner.Msg_Box()

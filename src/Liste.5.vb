@@ -137,7 +137,6 @@ Partial Public Class Liste
         ErstellungExcel.Close()
         CodeRechner.Meldung = "Unbekander Fehler!" & Chr(13) & "Möglicherweise kein Microsoft Excel installiert," & Chr(13) _
         & "Installiertes Office oder Excel erforderlich!"
-        ' 16 is MsgBoxStyle.Critical; the other error messages use it too.
         CodeRechner.Typ = vbCritical
         CodeRechner.Titel = "Fehler!"
         CodeRechner.Msg_Box()
